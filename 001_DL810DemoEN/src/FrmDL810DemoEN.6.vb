@@ -229,8 +229,9 @@ Partial Public Class FrmDL810DemoEN
         If sender Is btnContinueInventoryScanNoAFI Then
             inventoryState = &H2
         ElseIf sender Is btnNewInventoryScanWithAFI Then
-            ' Tab 4 takes the AFI from tbUserAFI, and any other tab takes it from tbAFI.
-            If TabControl1.SelectedIndex = 4 Then '用户自定义页
+            ' The customized block length page takes the AFI from tbUserAFI, and any other tab takes
+            ' it from tbAFI.
+            If TabControl1.SelectedTab Is tpCustomizeBlockLength Then '用户自定义页
                 If tbUserAFI.Text = "" Then
                     MessageBox.Show("Input AFI", "Information")
                     Return
@@ -245,7 +246,7 @@ Partial Public Class FrmDL810DemoEN
             End If
             inventoryState = &H7
         ElseIf sender Is btnContinueInventoryScanWithAFI Then
-            If TabControl1.SelectedIndex = 4 Then '用户自定义页
+            If TabControl1.SelectedTab Is tpCustomizeBlockLength Then '用户自定义页
                 If tbUserAFI.Text = "" Then
                     MessageBox.Show("Input AFI", "Information")
                     Return

@@ -866,11 +866,11 @@ Partial Public Class FrmDL810DemoEN
                 ' Convert.ToChar gives the character with that code.
                 tbScanModeCoustomSpaceMark.Text = Convert.ToChar(ScanParams(7))
             Else
-                ' Inverse of the 1 << index encoding in btnStartScanMode_Click. Values of 16 and
-                ' above map through the high nibble, e.g. 16 gives index 4 and 32 gives index 5.
-                ' Change both places together.
+                ' Inverse of the 1 << index encoding in btnStartScanMode_Click: values below 16 give
+                ' their bit number, e.g. 8 gives index 3. Values of 16 and above map through the high
+                ' nibble, e.g. 16 gives index 4 and 32 gives index 5. Change both places together.
                 If ScanParams(6) < 16 Then
-                    cbbScanModeSpaceMark.SelectedIndex = ScanParams(6) - 1
+                    cbbScanModeSpaceMark.SelectedIndex = CInt(Math.Log(ScanParams(6), 2))
                 Else
                     cbbScanModeSpaceMark.SelectedIndex = (ScanParams(6) >> 4) + 3
                 End If
@@ -882,7 +882,7 @@ Partial Public Class FrmDL810DemoEN
                 tbScanModeCoustomEndMark.Text = Convert.ToChar(ScanParams(9))
             Else
                 If ScanParams(8) < 16 Then
-                    cbbScanModeEndMark.SelectedIndex = ScanParams(8) - 1
+                    cbbScanModeEndMark.SelectedIndex = CInt(Math.Log(ScanParams(8), 2))
                 Else
                     cbbScanModeEndMark.SelectedIndex = (ScanParams(8) >> 4) + 3
                 End If
