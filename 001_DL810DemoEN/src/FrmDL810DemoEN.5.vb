@@ -450,7 +450,8 @@ Partial Public Class FrmDL810DemoEN
 
     End Sub
     Private Sub cbbAlreadyOpenedPortList_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbbAlreadyOpenedPortList.SelectedValueChanged
-
+        ' Removing the last port from the list also raises this event, with no port left to read.
+        If cbbAlreadyOpenedPortList.SelectedItem Is Nothing Then Exit Sub
         InitializeBtnEnable()
         Dim strtmp As String = cbbAlreadyOpenedPortList.SelectedItem.ToString()
         ' portIndex takes the COM number from the item text. Every later command is sent through

@@ -197,7 +197,8 @@ Partial Public Class FrmDL810DemoEN
     Private Sub btnNewInventoryScanNoAFI_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNewInventoryScanNoAFI.Click, btnContinueInventoryScanNoAFI.Click, btnNewInventoryScanWithAFI.Click, btnContinueInventoryScanWithAFI.Click, btnUserNewInventoryScanNoAFI.Click, btnUserContinueInventoryScanNoAFI.Click, btnUserNewInventoryScanWithAFI.Click, btnUserContinueInventoryScanWithAFI.Click
         Dim iRet As Integer = 48
         ' The state starts at 6, a new scan without AFI. Continue without AFI is 2, new with AFI
-        ' is 7, and continue with AFI is 3. Buttons that match no branch below keep 6.
+        ' is 7, and continue with AFI is 3. The user page's buttons take the states of their
+        ' counterparts. Buttons that match no branch below keep 6.
         Dim inventoryState As Byte = 6
         Dim tempAFI As Byte = 0
         ' 2351 bytes is the largest reply this call can fill, at 9 bytes per tag.
@@ -226,9 +227,9 @@ Partial Public Class FrmDL810DemoEN
         cbbMaxBlockNum.Items.Clear()
         cbbBlockSize.Items.Clear()
 
-        If sender Is btnContinueInventoryScanNoAFI Then
+        If sender Is btnContinueInventoryScanNoAFI Or sender Is btnUserContinueInventoryScanNoAFI Then
             inventoryState = &H2
-        ElseIf sender Is btnNewInventoryScanWithAFI Then
+        ElseIf sender Is btnNewInventoryScanWithAFI Or sender Is btnUserNewInventoryScanWithAFI Then
             ' The customized block length page takes the AFI from tbUserAFI, and any other tab takes
             ' it from tbAFI.
             If TabControl1.SelectedTab Is tpCustomizeBlockLength Then '用户自定义页
@@ -245,7 +246,7 @@ Partial Public Class FrmDL810DemoEN
                 tempAFI = Convert.ToByte(tbAFI.Text, 16)
             End If
             inventoryState = &H7
-        ElseIf sender Is btnContinueInventoryScanWithAFI Then
+        ElseIf sender Is btnContinueInventoryScanWithAFI Or sender Is btnUserContinueInventoryScanWithAFI Then
             If TabControl1.SelectedTab Is tpCustomizeBlockLength Then '用户自定义页
                 If tbUserAFI.Text = "" Then
                     MessageBox.Show("Input AFI", "Information")
