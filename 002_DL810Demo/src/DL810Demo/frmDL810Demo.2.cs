@@ -24,6 +24,7 @@ namespace DL810Demo
             string tagInfo3 = "";
 
             cbUIDListforInfo.Items.Clear();
+            cbUserUidList.Items.Clear();
             lbUIDList.Items.Clear();
             labelCardNum.Text = "0";
             tbSystemInfoData.Text = "";
@@ -163,8 +164,6 @@ namespace DL810Demo
                         {
                             text = str3.Substring(18 * I, 18);
                             this.cbUIDListforInfo.Items.Add(text.Substring(2, 16));
-                            // cbUserUidList is never cleared at the top of this handler, unlike
-                            // the other lists, so repeated scans add duplicate entries to it.
                             this.cbUserUidList.Items.Add(text.Substring(2, 16));
                             this.lbUIDList.Items.Add(text);
                             // The label is set inside the loop, so with zero tags it keeps the "0"
@@ -621,8 +620,8 @@ namespace DL810Demo
             {
                 return;
             }
-            // SelectedTab still refers to the tab being left, not e.TabPage, so these blocks reset
-            // the page the user is leaving.
+            // SelectedTab is already the page being entered, so these blocks set up the page the
+            // user opens.
             if (this.tabControl1.SelectedTab == this.tpGeneralOperation)
             {
                 this.btnReadSingleBlock.Enabled = false;
@@ -857,14 +856,12 @@ namespace DL810Demo
             else if (scanModeStatus[6] < 0x10)
             {
                 // This reverses the 1 << index encoding for the low nibble: 0x01 maps to 0, 0x02
-                // to 1, 0x04 to 3 and 0x08 to 7. That matches the sender only for indexes 0 and 1,
-                // and a value of 0 gives -1, which clears the selection.
-                this.cbScanModeSpaceMark.SelectedIndex = scanModeStatus[6] - 1;
+                // to 1, 0x04 to 2 and 0x08 to 3.
+                this.cbScanModeSpaceMark.SelectedIndex = (int)Math.Log(scanModeStatus[6], 2);
             }
             else
             {
-                // High-nibble marks map by shifting: 0x10 gives index 4 and 0x20 gives index 5,
-                // matching 1 << index for those two entries only.
+                // High-nibble marks map by shifting: 0x10 gives index 4 and 0x20 gives index 5.
                 this.cbScanModeSpaceMark.SelectedIndex = (scanModeStatus[6] >> 4) + 3;
             }
             if ((scanModeStatus[8] & 0x80) == 0x80)
@@ -874,7 +871,7 @@ namespace DL810Demo
             }
             else if (scanModeStatus[8] < 0x10)
             {
-                this.cbScanModeEndMark.SelectedIndex = scanModeStatus[8] - 1;
+                this.cbScanModeEndMark.SelectedIndex = (int)Math.Log(scanModeStatus[8], 2);
             }
             else
             {

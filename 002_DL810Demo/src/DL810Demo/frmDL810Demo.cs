@@ -6,6 +6,16 @@ namespace DL810Demo
 {
 	public partial class frmDL810Demo : System.Windows.Forms.Form
 	{
+		private byte	readerAddr = 0xff;						//Reader address
+		private int		portIndex = -1;							//Port handle of the current port
+		private bool	fIsAppClose = false;
+		private bool	fIsScanMode = false;
+		private bool	fIsTestMode = false;
+		private System.Collections.Generic.List<int>	AlreadyOpenPortList = new System.Collections.Generic.List<int>();
+		private string	DSFIDAndUIDList = "";
+		private byte	totalCardNumber = 0;
+		private byte	UserDefineBlockSize = 0;
+
 		///*查询配置字*/
 		private void GetParseMode()
 		{
@@ -89,6 +99,152 @@ namespace DL810Demo
 			tbReaderInfoType.Text = "";
 			tbReaderInfoInventoryScanTime.Text = "";
 			tbReaderInfoProtocol.Text = "";
+		}
+
+		/*Get Reader Information*/
+		private void btnGetReaderInfo_Click(object sender, System.EventArgs e)
+		{
+			int		result = 0x30;
+			byte[]	versionInfo = new byte[2];
+			byte	readerType = 0;
+			byte[]	trType = new byte[2];
+			byte	scanTime = 0;
+
+			if (tbReaderAddr.Text == "")
+			{
+				MessageBox.Show ("Input Reader Address");
+				return;
+			}
+
+			readerAddr = Convert.ToByte(tbReaderAddr.Text, 16);
+			result = StaticClassReaderA.GetReaderInformation(ref readerAddr, versionInfo, ref readerType, trType, ref scanTime, portIndex);
+			ClearReaderInformation();
+			if (result == 0)
+			{
+				tbReadInfoAddr.Text = Convert.ToString(readerAddr, 16).PadLeft(2, '0').ToUpper();
+				tbReaderInfoVersion.Text = versionInfo[0].ToString().PadLeft(2, '0') + "." + versionInfo[1].ToString().PadRight(2, '0');
+				tbReaderInfoInventoryScanTime.Text = scanTime.ToString();
+				tbReaderInfoType.Text = GetReaderType(readerType);
+				if (trType[1] == 0x08)
+				{
+					tbReaderInfoProtocol.Text = "ISO/IEC 15693";
+				}
+
+				string	type = tbReaderInfoType.Text;
+				if ((String.Compare(tbReaderInfoVersion.Text, "06.00") > 0) || (type == "DL810_01T") || (type == "DL810_02T") || (type == "DL810_03T")
+					|| (type == "DL810_91T") || (type == "DL810_92T") || (type == "DL810_93T") || (type == "DL810_96") || (type == "DL810_96A")
+					|| (type == "DL810_01TSC") || (type == "DL810_91TSC"))
+				{
+					GetParseMode();
+				}
+			}
+			AddCmdLog("Get Reader Information", result);
+		}
+
+		/*Return the controls the handlers switch to their state at start*/
+		private void InitializeBtnEnable()
+		{
+			timerTestMode.Enabled = false;
+			timerScanMode.Enabled = false;
+			btnReadSingleBlock.Enabled = false;
+			btnWriteSingleBlock.Enabled = false;
+			btnReadMultiBlock.Enabled = false;
+			btnLcokBlock.Enabled = false;
+			gbpAFI.Enabled = false;
+			gbpDSFID.Enabled = false;
+			btnGetSystemInfo.Enabled = false;
+			gbpOtherCmd.Enabled = false;
+			btnSelect.Enabled = true;
+			btnStayQuite.Enabled = true;
+			cbUIDListforInfo.Enabled = true;
+			rbParseModeWPPM.Enabled = true;
+			rbParseModeDPPM.Enabled = true;
+			rbModulation10.Enabled = true;
+			rbModulation100.Enabled = true;
+			btnStartTestMode.Enabled = true;
+			btnStopTestMode.Enabled = false;
+			btnStartScanMode.Enabled = true;
+			btnStopScanMode.Enabled = false;
+			btnDisplayOn.Enabled = false;
+			btnDisplayOff.Enabled = false;
+			btnUserReadSingleBlock.Enabled = false;
+			btnUserWriteSingleBlock.Enabled = false;
+			btnUserReadMultiBlock.Enabled = false;
+		}
+
+		/*Return code text*/
+		private string DL810_00GetReturnCodeDesc(int cmdRet)
+		{
+			switch (cmdRet)
+			{
+				case 0x00:
+					return "successfully";
+				case 0x01:
+					return "Command operand length error";
+				case 0x02:
+					return "Command not supported";
+				case 0x03:
+					return "Operation data range error";
+				case 0x04:
+					return "CMD can't execute at current";
+				case 0x05:
+					return "RF field is inactive";
+				case 0x06:
+					return "EEPROM operation error";
+				case 0x0a:
+					return "Inventoryscantime overflow";
+				case 0x0b:
+					return "Not all tag's UID are collected.";
+				case 0x0c:
+					return "ISO error";
+				case 0x0e:
+					return "No Tags";
+				case 0x0f:
+					return "Operation error";
+				case 0x30:
+					return "Communication Error";
+				case 0x31:
+					return "CRC checksummat Error";
+				case 0x33:
+					return "Communication busy";
+				case 0x35:
+					return "Port Opend";
+				case 0x36:
+					return "Port Already Closed";
+				case 0x37:
+					return "Invalid PortHandle";
+				case 0x38:
+					return "Invalid Port";
+				default:
+					return "";
+			}
+		}
+
+		/*ISO error code text*/
+		private string DL810_00GetErrorCodeDesc(byte errorCode)
+		{
+			switch (errorCode)
+			{
+				case 0x01:
+					return "Commands  not supported ";
+				case 0x02:
+					return "Unknown Command ";
+				case 0x03:
+					return "Operation not supported ";
+				case 0x0f:
+					return "Unknown error ";
+				case 0x10:
+					return "Block can't be used or does not exist ";
+				case 0x11:
+				case 0x12:
+					return "Block is locked";
+				case 0x13:
+					return "Block can't be operated normally";
+				case 0x14:
+					return "Block can't be locked normally";
+				default:
+					return "";
+			}
 		}
 
 		#region Private Function
@@ -390,7 +546,9 @@ namespace DL810Demo
 		/*select port no*/
 		private void cbAlreadyOpenedPortList_SelectedValueChanged(object sender, System.EventArgs e)
 		{
-			GetCurrentUsePort ();
+			// Removing the last port from the list also raises this event, with no port left to read.
+			if (!GetCurrentUsePort ())
+				return;
 			// 255 is used as the address when talking to a newly selected port, before the reader
 			// info is read back.
 			readerAddr = 255;
