@@ -857,7 +857,7 @@ namespace DL810Demo
             {
                 // This reverses the 1 << index encoding for the low nibble: 0x01 maps to 0, 0x02
                 // to 1, 0x04 to 2 and 0x08 to 3.
-                this.cbScanModeSpaceMark.SelectedIndex = (int)Math.Log(scanModeStatus[6], 2);
+                this.cbScanModeSpaceMark.SelectedIndex = (int)Math.Round(Math.Log(scanModeStatus[6], 2));
             }
             else
             {
@@ -871,7 +871,7 @@ namespace DL810Demo
             }
             else if (scanModeStatus[8] < 0x10)
             {
-                this.cbScanModeEndMark.SelectedIndex = (int)Math.Log(scanModeStatus[8], 2);
+                this.cbScanModeEndMark.SelectedIndex = (int)Math.Round(Math.Log(scanModeStatus[8], 2));
             }
             else
             {
