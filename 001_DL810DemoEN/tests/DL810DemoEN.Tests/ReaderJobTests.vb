@@ -5,7 +5,7 @@
 Public Class ReaderJobTests
 
     <Fact>
-    Public Sub OpenAutoThenClosePort()
+    Public Sub OpenAutoThenCloseThenOpenComN()
         Using d As New FormDriver()
             Assert.Equal("COM1", d.Combo("cbbAlreadyOpenedPortList").Text)
             Assert.Equal("COM1", d.Status(1))
@@ -16,6 +16,10 @@ Public Class ReaderJobTests
             Assert.Equal(0, d.Combo("cbbAlreadyOpenedPortList").Items.Count)
             Assert.False(d.Ctl(Of GroupBox)("gbpInventorySingle").Enabled)
             Assert.Equal("", d.Text("tbReaderInfoType"))
+            d.Combo("cbbComPortList").SelectedIndex = 1
+            d.Click("btnOpenComPort")
+            Assert.EndsWith("OpenComPort: successfully", d.Status())
+            Assert.Equal("COM1", d.Combo("cbbAlreadyOpenedPortList").Text)
         End Using
     End Sub
 

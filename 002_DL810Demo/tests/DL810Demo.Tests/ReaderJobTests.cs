@@ -12,7 +12,7 @@ namespace DL810Demo.Tests
     public class ReaderJobTests
     {
         [Fact]
-        public void OpenAutoThenClosePortClearsTheBoxes()
+        public void OpenAutoThenCloseThenOpenComN()
         {
             using (FormDriver d = new FormDriver())
             {
@@ -24,6 +24,10 @@ namespace DL810Demo.Tests
                 Assert.Empty(d.Combo("cbAlreadyOpenedPortList").Items);
                 Assert.Equal("", d.Text("tbReaderInfoType"));
                 Assert.Equal("FF", d.Text("tbReaderAddr"));
+                d.Combo("cbComPortList").SelectedIndex = 1;
+                d.Click("btnOpenComPort");
+                Assert.Equal("COM1", d.Combo("cbAlreadyOpenedPortList").Text);
+                Assert.Equal("DL810_93T", d.Text("tbReaderInfoType"));
             }
         }
 
