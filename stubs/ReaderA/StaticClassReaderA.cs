@@ -444,7 +444,7 @@ namespace ReaderA
             int result = UID == null ? Check(ComAdr, PortHandle) : Find(ComAdr, State, UID, PortHandle, out tag);
             if (result != Ok)
                 return result;
-            foreach (Tag t in tags.Where(t => UID == null || (tag != null && t == tag)))
+            foreach (Tag t in tags.Where(t => UID == null || t == tag))
                 t.State = TagState.Ready;
             ErrorCode = 0;
             return Ok;
