@@ -258,7 +258,7 @@ Partial Public Class FrmDL810DemoEN
         '{$ initial variable
         Dim blknum As Byte = 0
         Dim uid() As Byte = {0, 0, 0, 0, 0, 0, 0, 0}
-        Dim secByte(7) As Byte
+        Dim secByte(8) As Byte
 
         '{$ Check and set output display
         Try
@@ -288,8 +288,7 @@ Partial Public Class FrmDL810DemoEN
             If ret = 0 Then
                 ' The result keeps one byte more than the block size. The display then puts a
                 ' space after the first byte so it stands apart from the block data, e.g. size 4
-                ' gives 5 bytes shown as "XX XXXXXXXX". Resize truncates the 8-byte buffer or pads
-                ' it with zeros.
+                ' gives 5 bytes shown as "XX XXXXXXXX".
                 System.Array.Resize(secByte, UserDefineBlockSize + 1)
                 tbUserDataGetted.Text = ByteArrayToHexString(secByte).Replace(" ", "").Insert(2, " ")
             End If

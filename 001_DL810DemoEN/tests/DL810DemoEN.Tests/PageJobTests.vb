@@ -108,20 +108,26 @@ Public Class PageJobTests
     Public Sub UserBlocksAreWrittenAndRead()
         Using d As New FormDriver()
             d.ShowTab("tpCustomizeBlockLength")
+            d.Combo("cbUserBlockSizeSet").SelectedIndex = 7
+            d.Click("btnSetUserBlockSize")
+            d.Click("btnGetUserBlockSize")
             TagJobTests.PickTag(d, "04", "cbbUserUidList", "btnUserNewInventoryScanNoAFI")
             d.Combo("cbbUserMaxBlockNum").SelectedIndex = 27
             d.Combo("cbbUserBlockNumber").SelectedIndex = 10
-            d.SetText("tbUserDataToWrite", "A1B2C3D4")
+            d.SetText("tbUserDataToWrite", "1122334455667788")
             d.Click("btnUserWriteSingleBlock")
-            Assert.EndsWith("Write Single Block: successfully ", d.Status())
+            Dim written As String = d.Status()
             d.Click("btnUserReadSingleBlock")
-            Assert.Equal("00 A1B2C3D4", d.Text("tbUserDataGetted"))
             d.Combo("cbbUserStartBlockNumber").SelectedIndex = 9
             d.Combo("cbbUserEndBlockNumber").SelectedIndex = 10
             d.Click("btnUserReadMultiBlock")
             Dim rows As ListView = Application.OpenForms.OfType(Of frmMultipleBlockDataList)().Single().ListView1
+            d.Combo("cbUserBlockSizeSet").SelectedIndex = 3
+            d.Click("btnSetUserBlockSize")
+            Assert.EndsWith("Write Single Block: successfully ", written)
+            Assert.Equal("00 1122334455667788", d.Text("tbUserDataGetted"))
             Assert.Equal("10", rows.Items(1).Text)
-            Assert.Equal("00 A1B2C3D4", rows.Items(1).SubItems(1).Text)
+            Assert.Equal("00 1122334455667788", rows.Items(1).SubItems(1).Text)
         End Using
     End Sub
 

@@ -178,7 +178,7 @@ namespace DL810Demo
             int result = 0x30;
             byte StartBlockNum = 0x00;
             byte[] useAddr;
-            byte[] blockData = new byte[8];
+            byte[] blockData = new byte[9];
             byte[] uid = new byte[8];
             
             tbUserDataGetted.Text = "";

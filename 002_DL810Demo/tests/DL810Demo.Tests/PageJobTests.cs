@@ -129,20 +129,26 @@ namespace DL810Demo.Tests
             using (FormDriver d = new FormDriver())
             {
                 d.ShowTab("tpCoustomDataLen");
+                d.Combo("cbUserBlockSizeSet").SelectedIndex = 7;
+                d.Click("btnSetUserBlockSize");
+                d.Click("btnGetUserBlockSize");
                 d.PickTag("04", "cbUserUidList", "btnUserNewInventoryScanNoAFI");
                 d.Combo("cbUserMaxBlockNum").SelectedIndex = 27;
                 d.Combo("cbUserBlockNumber").SelectedIndex = 10;
-                d.SetText("tbUserDataToWrite", "A1B2C3D4");
+                d.SetText("tbUserDataToWrite", "1122334455667788");
                 d.Click("btnUserWriteSingleBlock");
-                Assert.EndsWith("Write Block: successfully ", d.Status());
+                string written = d.Status();
                 d.Click("btnUserReadSingleBlock");
-                Assert.Equal("00 A1B2C3D4", d.Text("tbUserDataGetted"));
                 d.Combo("cbUserStartBlockNumber").SelectedIndex = 9;
                 d.Combo("cbUserEndBlockNumber").SelectedIndex = 10;
                 d.Click("btnUserReadMultiBlock");
                 ListView rows = Application.OpenForms.OfType<frmMultipleBlockDataList>().Single().ListView1;
+                d.Combo("cbUserBlockSizeSet").SelectedIndex = 3;
+                d.Click("btnSetUserBlockSize");
+                Assert.EndsWith("Write Block: successfully ", written);
+                Assert.Equal("00 1122334455667788", d.Text("tbUserDataGetted"));
                 Assert.Equal("10", rows.Items[1].Text);
-                Assert.Equal("00 A1B2C3D4", rows.Items[1].SubItems[1].Text);
+                Assert.Equal("00 1122334455667788", rows.Items[1].SubItems[1].Text);
             }
         }
 
