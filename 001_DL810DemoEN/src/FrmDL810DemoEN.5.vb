@@ -549,7 +549,7 @@ Partial Public Class FrmDL810DemoEN
 
     Private Sub btnGetCurrentANT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGetCurrentANT.Click
 
-        tbInputStatus.Text = ""
+        tbANTCurrentUsed.Text = ""
 
         Dim antState As Byte
         Dim result As Integer = StaticClassReaderA.GetANTStatus(readerAddr, antState, portIndex)

@@ -129,11 +129,13 @@ Public Class ReaderJobTests
         Using d As New FormDriver()
             d.Ctl(Of RadioButton)("rbANT3").Checked = True
             d.Click("bntSetActiveANT")
+            d.Click("btnGetInputStatus")
             d.Click("btnGetCurrentANT")
             Dim shown As String = d.Text("tbANTCurrentUsed")
             d.Ctl(Of RadioButton)("rbANT1").Checked = True
             d.Click("bntSetActiveANT")
             Assert.Equal("ANT3", shown)
+            Assert.Equal("Low", d.Text("tbInputStatus"))
         End Using
     End Sub
 
