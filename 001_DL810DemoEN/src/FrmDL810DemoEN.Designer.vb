@@ -514,6 +514,7 @@ Partial Class FrmDL810DemoEN
         'tbReaderAddr
         '
         Me.tbReaderAddr.Location = New System.Drawing.Point(320, 48)
+        Me.tbReaderAddr.MaxLength = 2
         Me.tbReaderAddr.Name = "tbReaderAddr"
         Me.tbReaderAddr.Size = New System.Drawing.Size(40, 20)
         Me.tbReaderAddr.Text = "FF"
@@ -659,6 +660,7 @@ Partial Class FrmDL810DemoEN
         'tbAddressToWrite
         '
         Me.tbAddressToWrite.Location = New System.Drawing.Point(95, 20)
+        Me.tbAddressToWrite.MaxLength = 2
         Me.tbAddressToWrite.Name = "tbAddressToWrite"
         Me.tbAddressToWrite.Size = New System.Drawing.Size(50, 20)
         '
@@ -1342,6 +1344,7 @@ Partial Class FrmDL810DemoEN
         'tbAFI
         '
         Me.tbAFI.Location = New System.Drawing.Point(55, 20)
+        Me.tbAFI.MaxLength = 2
         Me.tbAFI.Name = "tbAFI"
         Me.tbAFI.Size = New System.Drawing.Size(40, 20)
         '
@@ -1380,6 +1383,7 @@ Partial Class FrmDL810DemoEN
         'tbDSFID
         '
         Me.tbDSFID.Location = New System.Drawing.Point(60, 20)
+        Me.tbDSFID.MaxLength = 2
         Me.tbDSFID.Name = "tbDSFID"
         Me.tbDSFID.Size = New System.Drawing.Size(40, 20)
         '
@@ -2050,6 +2054,7 @@ Partial Class FrmDL810DemoEN
         'tbUserAFI
         '
         Me.tbUserAFI.Location = New System.Drawing.Point(375, 23)
+        Me.tbUserAFI.MaxLength = 2
         Me.tbUserAFI.Name = "tbUserAFI"
         Me.tbUserAFI.Size = New System.Drawing.Size(40, 20)
         '

@@ -514,6 +514,7 @@ namespace DL810Demo
             // tbReaderAddr
             // 
             this.tbReaderAddr.Location = new System.Drawing.Point(90, 45);
+            this.tbReaderAddr.MaxLength = 2;
             this.tbReaderAddr.Name = "tbReaderAddr";
             this.tbReaderAddr.Size = new System.Drawing.Size(40, 21);
             this.tbReaderAddr.Text = "FF";
@@ -694,6 +695,7 @@ namespace DL810Demo
             // tbAddressToWrite
             // 
             this.tbAddressToWrite.Location = new System.Drawing.Point(75, 19);
+            this.tbAddressToWrite.MaxLength = 2;
             this.tbAddressToWrite.Name = "tbAddressToWrite";
             this.tbAddressToWrite.Size = new System.Drawing.Size(40, 21);
             this.tbAddressToWrite.KeyPress += new System.Windows.Forms.KeyPressEventHandler(this.tbReaderAddr_KeyPress);
@@ -1449,6 +1451,7 @@ namespace DL810Demo
             // tbAFI
             // 
             this.tbAFI.Location = new System.Drawing.Point(55, 30);
+            this.tbAFI.MaxLength = 2;
             this.tbAFI.Name = "tbAFI";
             this.tbAFI.Size = new System.Drawing.Size(40, 21);
             this.tbAFI.KeyPress += new System.Windows.Forms.KeyPressEventHandler(this.tbReaderAddr_KeyPress);
@@ -1491,6 +1494,7 @@ namespace DL810Demo
             // tbDSFID
             // 
             this.tbDSFID.Location = new System.Drawing.Point(55, 30);
+            this.tbDSFID.MaxLength = 2;
             this.tbDSFID.Name = "tbDSFID";
             this.tbDSFID.Size = new System.Drawing.Size(40, 21);
             this.tbDSFID.KeyPress += new System.Windows.Forms.KeyPressEventHandler(this.tbReaderAddr_KeyPress);
@@ -2379,6 +2383,7 @@ namespace DL810Demo
             // tbUserAFI
             // 
             this.tbUserAFI.Location = new System.Drawing.Point(80, 98);
+            this.tbUserAFI.MaxLength = 2;
             this.tbUserAFI.Name = "tbUserAFI";
             this.tbUserAFI.Size = new System.Drawing.Size(40, 21);
             this.tbUserAFI.KeyPress += new System.Windows.Forms.KeyPressEventHandler(this.tbReaderAddr_KeyPress);
