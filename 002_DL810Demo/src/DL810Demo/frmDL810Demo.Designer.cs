@@ -377,7 +377,7 @@ namespace DL810Demo
             // statusBPCmdInfo
             // 
             this.statusBPCmdInfo.Name = "statusBPCmdInfo";
-            this.statusBPCmdInfo.Width = 600;
+            this.statusBPCmdInfo.Width = 500;
             // 
             // statusBPCommunicationStatus
             // 
@@ -387,7 +387,7 @@ namespace DL810Demo
             // statusBPTagInfo
             // 
             this.statusBPTagInfo.Name = "statusBPTagInfo";
-            this.statusBPTagInfo.Width = 250;
+            this.statusBPTagInfo.Width = 350;
             // 
             // tpGeneralOperation
             // 
