@@ -153,7 +153,7 @@ Partial Public Class FrmDL810DemoEN
 
             ' On these models the two outputs drive an LED and a buzzer. Index 0 then means "On"
             ' or "Green" instead of "Low".
-            If (tbReaderInfoType.Text = "DL810_37" Or tbReaderInfoType.Text = "DL810_37SC" Or tbReaderInfoType.Text = "DL810_36" Or tbReaderInfoType.Text = "DL810_36SR" Or tbReaderInfoType.Text = "DL810_36CF") Then
+            If (tbReaderInfoType.Text = "DL810_37" Or tbReaderInfoType.Text = "DL810_37SC" Or tbReaderInfoType.Text = "DL810_36" Or tbReaderInfoType.Text = "DL810_36SC" Or tbReaderInfoType.Text = "DL810_36CF") Then
                 label16.Text = "LED"
                 label15.Text = "Buzzer"
                 cbbOutput1Status.Items.Clear()
@@ -333,6 +333,10 @@ Partial Public Class FrmDL810DemoEN
 
         Try
             btnOpenComPort.Enabled = False
+            If tbReaderAddr.Text = "" Then
+                MessageBox.Show("Input ReaderAddr", "Information")
+                Exit Sub
+            End If
             readerAddr = CByte("&H" + tbReaderAddr.Text)
             Cursor = Cursors.WaitCursor
 
@@ -343,10 +347,6 @@ Partial Public Class FrmDL810DemoEN
                 result = StaticClassReaderA.AutoOpenComPort(port, readerAddr, portIndex)
             Else
 
-                If tbReaderAddr.Text = "" Then
-                    MessageBox.Show("Input ReaderAddr", "Information")
-                    Exit Sub
-                End If
                 Dim strtmp As String = cbbComPortList.SelectedItem.ToString()
                 ' Items are expected as "COM" followed by the number. For example, "COM12" gives
                 ' 12.
@@ -539,9 +539,9 @@ Partial Public Class FrmDL810DemoEN
             If (receiveChannelStatus = 1) Then
                 tbReceiveChannelStatus.Text = "RXOnly"
             ElseIf (receiveChannelStatus = 2) Then
-                tbReceiveChannelStatus.Text = "TX/RX + RXOnly"
-            ElseIf (receiveChannelStatus = 3) Then
                 tbReceiveChannelStatus.Text = "TX/RX"
+            ElseIf (receiveChannelStatus = 3) Then
+                tbReceiveChannelStatus.Text = "TX/RX + RXOnly"
             End If
         End If
         AddCmdLog("GetReceiveChannelStatus", result)

@@ -555,9 +555,9 @@ Partial Public Class FrmDL810DemoEN
         If rdbAddressMode.Checked Then
             tempUID = HexStringToByteArray(cbbUIDListforInfo.SelectedItem.ToString)
         End If
-        ' cbbWriteType.SelectedText decides whether 8 is added to the state; see
+        ' cbbWriteType.Text decides whether 8 is added to the state; see
         ' GetState(writeType).
-        state = GetState(cbbWriteType.SelectedText)
+        state = GetState(cbbWriteType.Text)
         iRet = ReaderA.StaticClassReaderA.WriteAFI(readerAddr, state, tempUID, tengAFI, blockNum, portIndex)
         AddCmdLog("Wrtite AFI", iRet, blockNum)
     End Sub
@@ -578,7 +578,7 @@ Partial Public Class FrmDL810DemoEN
         If rdbAddressMode.Checked Then
             tempUID = HexStringToByteArray(cbbUIDListforInfo.SelectedItem.ToString)
         End If
-        state = GetState(cbbWriteType.SelectedText)
+        state = GetState(cbbWriteType.Text)
         iRet = ReaderA.StaticClassReaderA.LockAFI(readerAddr, state, tempUID, blockNum, portIndex)
         AddCmdLog("Lock AFI", iRet, blockNum)
     End Sub
@@ -602,7 +602,7 @@ Partial Public Class FrmDL810DemoEN
         If rdbAddressMode.Checked Then
             tempUID = HexStringToByteArray(cbbUIDListforInfo.SelectedItem.ToString)
         End If
-        state = GetState(cbbWriteType.SelectedText)
+        state = GetState(cbbWriteType.Text)
         iRet = ReaderA.StaticClassReaderA.WriteDSFID(readerAddr, state, tempUID, tempDSFID, blockNum, portIndex)
         AddCmdLog("Write DSFID", iRet, blockNum)
 
@@ -623,7 +623,7 @@ Partial Public Class FrmDL810DemoEN
         If rdbAddressMode.Checked Then
             tempUID = HexStringToByteArray(cbbUIDListforInfo.SelectedItem.ToString)
         End If
-        state = GetState(cbbWriteType.SelectedText)
+        state = GetState(cbbWriteType.Text)
         iRet = ReaderA.StaticClassReaderA.LockDSFID(readerAddr, state, tempUID, blockNum, portIndex)
         AddCmdLog("Lock DSFID", iRet, blockNum)
     End Sub
@@ -632,7 +632,7 @@ Partial Public Class FrmDL810DemoEN
         Dim iRet As Integer = 48
         Dim blockNum As Byte = 0
         Dim uintTemp(7) As Byte
-        If rdbAddressMode.Checked And (cbbUIDListforInfo.Items.Count = 0 Or cbbUIDListforInfo.SelectedItem Is Nothing) Then
+        If cbbUIDListforInfo.Items.Count = 0 Or cbbUIDListforInfo.SelectedItem Is Nothing Then
             MessageBox.Show("Select a UID", "Information")
             Return
         End If
@@ -646,7 +646,7 @@ Partial Public Class FrmDL810DemoEN
         Dim iRet As Integer = 48
         Dim blockNum As Byte = 0
         Dim uintTemp(7) As Byte
-        If (rdbAddressMode.Checked And (cbbUIDListforInfo.Items.Count = 0 Or cbbUIDListforInfo.SelectedItem Is Nothing)) Then
+        If (cbbUIDListforInfo.Items.Count = 0 Or cbbUIDListforInfo.SelectedItem Is Nothing) Then
             MessageBox.Show("Select a UID", "Information")
             Return
         End If
@@ -685,10 +685,12 @@ Partial Public Class FrmDL810DemoEN
 
     '根据最大可选地址，更新 起始地址、结束地址、操作地址等组合框的项目
     Private Sub cbbMaxBlockNum_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbbMaxBlockNum.SelectedIndexChanged
-        ' The lists are only appended to. Callers clear them before this selection changes,
-        ' otherwise the entries would double.
+        ' The lists are refilled from 0 to the chosen maximum on every change.
         Dim CmaxBlockNum As Byte = cbbMaxBlockNum.SelectedIndex
-        For i As Byte = 0 To CmaxBlockNum
+        cbbBlockNumToOperation.Items.Clear()
+        cbbBeginBlok.Items.Clear()
+        cbbEndBlockNum.Items.Clear()
+        For i As Integer = 0 To CmaxBlockNum
 
             cbbBlockNumToOperation.Items.Add(i)
             cbbBeginBlok.Items.Add(i)
@@ -712,6 +714,10 @@ Partial Public Class FrmDL810DemoEN
             Return
         End If
         tbDataReaded.Text = ""
+        If cbbBlockNumToOperation.SelectedIndex < 0 Then
+            MessageBox.Show("Block number error", "Information")
+            Return
+        End If
         currentBlockNum = cbbBlockNumToOperation.SelectedIndex
         ' Index 0 means 4-byte blocks and index 1 means 8-byte blocks, which give states 0/1 and
         ' 4/5.

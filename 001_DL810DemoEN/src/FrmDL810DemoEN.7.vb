@@ -29,9 +29,13 @@ Partial Public Class FrmDL810DemoEN
         If rdbAddressMode.Checked = True Then
             uidlng = HexStringToByteArray(cbbUIDListforInfo.SelectedItem.ToString)
         End If
-        RfChannel = GetState(cbbWriteType.SelectedText)
-        ' The combo index is the block number. If nothing is selected, -1 does not fit a Byte and
-        ' the conversion throws OverflowException.
+        RfChannel = GetState(cbbWriteType.Text)
+        ' The combo index is the block number. With nothing selected, -1 does not fit a Byte, so
+        ' the user is asked for a block.
+        If cbbBlockNumToOperation.SelectedIndex < 0 Then
+            MessageBox.Show("Block number error", "Information")
+            Exit Sub
+        End If
         blknum = cbbBlockNumToOperation.SelectedIndex
 
         '{$ Communication with Reader
@@ -73,9 +77,13 @@ Partial Public Class FrmDL810DemoEN
         If rdbAddressMode.Checked = True Then
             uidlng = HexStringToByteArray(cbbUIDListforInfo.SelectedItem.ToString)
         End If
+        If cbbBlockNumToOperation.SelectedIndex < 0 Then
+            MessageBox.Show("Block number error", "Information")
+            Exit Sub
+        End If
         byteBlockNo = cbbBlockNumToOperation.SelectedIndex
 
-        uidpara = GetState(cbbBlockSize.SelectedIndex * 4 + 4, cbbWriteType.SelectedText, True)
+        uidpara = GetState(cbbBlockSize.SelectedIndex * 4 + 4, cbbWriteType.Text, True)
 
 
         '{$ Communication with Reader
@@ -118,6 +126,10 @@ Partial Public Class FrmDL810DemoEN
         End If
 
         '{$ Check Block Numbers
+        If cbbBeginBlok.SelectedIndex < 0 Then
+            MessageBox.Show("Block number error", "Information")
+            Exit Sub
+        End If
         byBlockNo = cbbBeginBlok.SelectedIndex '0~59
         If cbbEndBlockNum.SelectedIndex < byBlockNo Then
             MessageBox.Show("Block number error", "Information")
@@ -429,7 +441,10 @@ Partial Public Class FrmDL810DemoEN
             Dim max_block As Byte = cbbUserMaxBlockNum.SelectedIndex
             ' Item index equals block number, since the handlers send SelectedIndex as the block
             ' number. The list runs up to and including the selected maximum.
-            For blockNo As Byte = i To max_block
+            cbbUserBlockNumber.Items.Clear()
+            cbbUserStartBlockNumber.Items.Clear()
+            cbbUserEndBlockNumber.Items.Clear()
+            For blockNo As Integer = i To max_block
                 cbbUserBlockNumber.Items.Add(blockNo)
                 cbbUserStartBlockNumber.Items.Add(blockNo)
                 cbbUserEndBlockNumber.Items.Add(blockNo.ToString)
@@ -464,6 +479,10 @@ Partial Public Class FrmDL810DemoEN
         ' Spaces are removed first. The first two hex characters are the command code and the rest
         ' are parameters.
         buftmp = tbCmdTransparentRead.Text.Replace(" ", "")
+        If buftmp.Length < 2 Then
+            MessageBox.Show("Command Too Short", "Information")
+            Exit Sub
+        End If
 
         '{$ Initial Command
         ReDim uIcharCmdPara(CInt(buftmp.Length / 2 - 1))
@@ -675,8 +694,11 @@ Partial Public Class FrmDL810DemoEN
             ScanParam(6) = 1 << cbbScanModeSpaceMark.SelectedIndex '1 2 4 8 16 32 
         Else
             ScanParam(6) = 128       '1000 0000
-            ' Only the first ASCII byte of the text is sent. An empty box gives an empty array,
-            ' and indexing it throws.
+            ' Only the first ASCII byte of the text is sent, so an empty box is asked for.
+            If tbScanModeCoustomSpaceMark.Text = "" Then
+                MessageBox.Show("Input correct data", "Information")
+                Exit Sub
+            End If
             ScanParam(7) = System.Text.Encoding.ASCII.GetBytes(tbScanModeCoustomSpaceMark.Text)(0) '自定义的标识符
         End If
 
@@ -684,6 +706,10 @@ Partial Public Class FrmDL810DemoEN
             ScanParam(8) = 1 << cbbScanModeEndMark.SelectedIndex '1 2 4 8 16 32     
         Else
             ScanParam(8) = 128       '1000 0000
+            If tbScanModeCoustomEndMark.Text = "" Then
+                MessageBox.Show("Input correct data", "Information")
+                Exit Sub
+            End If
             ScanParam(9) = System.Text.Encoding.ASCII.GetBytes(tbScanModeCoustomEndMark.Text)(0) '自定义的标识符
         End If
 

@@ -50,7 +50,7 @@ namespace ReaderA
         private static readonly HashSet<Tag> reported = new HashSet<Tag>();
         private static readonly byte[][] spaceMarks = { new byte[] { 0x20 }, new byte[] { (byte)',' }, new byte[] { (byte)';' }, new byte[] { (byte)':' }, new byte[] { 0x09 }, new byte[] { (byte)'-' } };
         private static readonly byte[][] endMarks = { new byte[] { 0x0D, 0x0A }, new byte[] { 0x0D }, new byte[] { 0x0A }, new byte[] { 0x09 }, new byte[] { 0x20 }, new byte[] { (byte)';' } };
-        private static byte address = 0x00, readerType, scanTime = 30, accessTime, output, relay, antenna = 1, receiveChannel = 3, parseMode, userBlockLength = 4;
+        private static byte address = 0x00, readerType, scanTime = 30, accessTime, output, relay, antenna = 1, receiveChannel = 2, parseMode, userBlockLength = 4;
         private static byte[] version = new byte[2];
         private static bool rfOn = true;
         private static byte[] scanParam = { 0, 0x12, 0, 1, 0, 1, 1, 0, 1, 0, 0 };

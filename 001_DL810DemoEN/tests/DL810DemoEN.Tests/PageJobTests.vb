@@ -23,6 +23,11 @@ Public Class PageJobTests
             d.ShowTab("tpScanMode")
             Assert.EndsWith("GetScanModeStatus: successfully", d.Status())
             Dim data As TextBox = d.Ctl(Of TextBox)("tbScanModeData")
+            ' A custom mark left empty is asked for before scan mode starts.
+            d.Ctl(Of CheckBox)("ckbScanModeCoustomSpaceMark").Checked = True
+            d.ClickConfirmed("btnStartScanMode")
+            Assert.True(d.Ctl(Of Button)("btnStartScanMode").Enabled)
+            d.Ctl(Of CheckBox)("ckbScanModeCoustomSpaceMark").Checked = False
             d.Click("btnStartScanMode")
             Assert.True(d.WaitFor(Function() data.Text.Contains("03 10 20 30 40 50 08 E0 0D 0A")))
             d.Click("btnDisplayOff")
@@ -112,7 +117,9 @@ Public Class PageJobTests
             d.Click("btnSetUserBlockSize")
             d.Click("btnGetUserBlockSize")
             TagJobTests.PickTag(d, "04", "cbbUserUidList", "btnUserNewInventoryScanNoAFI")
+            d.Combo("cbbUserMaxBlockNum").SelectedIndex = 255
             d.Combo("cbbUserMaxBlockNum").SelectedIndex = 27
+            Assert.Equal(28, d.Combo("cbbUserBlockNumber").Items.Count)
             d.Combo("cbbUserBlockNumber").SelectedIndex = 10
             d.SetText("tbUserDataToWrite", "1122334455667788")
             d.Click("btnUserWriteSingleBlock")
@@ -144,6 +151,9 @@ Public Class PageJobTests
             d.SetText("tbCmdTransparentSpecifyResponeTime", "0010 20 06")
             d.Click("btnTransparentSpecifyResponeTime")
             Assert.Equal("00 11 22 33 44 ", d.Text("tbResponeTransparentSpecifyResponeTime"))
+            d.SetText("tbCmdTransparentRead", "2")
+            d.ClickConfirmed("btnTransparentRead")
+            Assert.Equal("", d.Text("tbResponeTransparentRead"))
             d.SetText("tbCmdTransparentRead", "99")
             d.Click("btnTransparentRead")
             Assert.EndsWith("TransparentRead: ISO error Commands  not supported ", d.Status())

@@ -16,6 +16,11 @@ Public Class ReaderJobTests
             Assert.Equal(0, d.Combo("cbbAlreadyOpenedPortList").Items.Count)
             Assert.False(d.Ctl(Of GroupBox)("gbpInventorySingle").Enabled)
             Assert.Equal("", d.Text("tbReaderInfoType"))
+            ' An empty reader address is asked for, not converted.
+            d.SetText("tbReaderAddr", "")
+            d.ClickConfirmed("btnOpenComPort")
+            Assert.Equal(0, d.Combo("cbbAlreadyOpenedPortList").Items.Count)
+            d.SetText("tbReaderAddr", "FF")
             d.Combo("cbbComPortList").SelectedIndex = 1
             d.Click("btnOpenComPort")
             Assert.EndsWith("OpenComPort: successfully", d.Status())
@@ -151,6 +156,7 @@ Public Class ReaderJobTests
             d.Click("btnGetReaderInfo")
             Dim pages As Integer = d.Ctl(Of TabControl)("TabControl1").TabPages.Count
             d.Ctl(Of CheckBox)("checkBSetRTXChannel").Checked = True
+            d.Ctl(Of CheckBox)("checkBSetRXChannel").Checked = False
             d.Click("btnSetReceiveChannel")
             Assert.Equal("RXOnly", shown)
             ' An RXOnly DL810_96A loses the transparent command page.

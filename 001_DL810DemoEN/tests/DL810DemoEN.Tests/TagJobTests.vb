@@ -66,6 +66,16 @@ Public Class TagJobTests
             Assert.Equal(250, d.Combo("cbbBlockNumToOperation").Items.Count)
             Assert.Equal("Fujitsu,Type A/B, 8 Bytes/Block, 250 Blocks", d.Status(2))
             Assert.True(d.Ctl(Of GroupBox)("gbpAFI").Enabled)
+            ' A maximum chosen by hand refills the lists, up to the last block number 255.
+            d.Combo("cbbMaxBlockNum").SelectedIndex = 255
+            d.Combo("cbbMaxBlockNum").SelectedIndex = 9
+            Assert.Equal(10, d.Combo("cbbBlockNumToOperation").Items.Count)
+            Assert.Equal(10, d.Combo("cbbEndBlockNum").Items.Count)
+            ' A scan empties the block lists; a block command then asks for a block.
+            d.Click("btnNewInventoryScanNoAFI")
+            d.ClickConfirmed("btnReadSingleBlock")
+            d.ClickConfirmed("btnReadMultiBlock")
+            Assert.Equal("", d.Text("tbDataReaded"))
         End Using
     End Sub
 
@@ -148,6 +158,13 @@ Public Class TagJobTests
     <Fact>
     Public Sub SelectQuietAndResetMoveTheTagStates()
         Using d As New FormDriver()
+            ' Select and Stay Quiet always address a tag, so with no UID listed they ask for one.
+            d.Click("btnNewInventoryScanNoAFI")
+            d.Click("btnContinueInventoryScanNoAFI")
+            d.Click("rdbNonAddressMode")
+            d.ClickConfirmed("btnSelect")
+            d.ClickConfirmed("btnStayQuite")
+            d.Click("rdbAddressMode")
             PickTag(d, "04")
             d.Click("btnStayQuite")
             Assert.EndsWith("StayQuiet: successfully ", d.Status())
