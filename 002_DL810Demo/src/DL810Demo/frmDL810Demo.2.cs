@@ -547,9 +547,8 @@ namespace DL810Demo
             if (result == 0)
             {
                 dataList = new frmMultipleBlockDataList();
-                // The window title reads SelectedItem without checking it. In non-address mode
-                // with no UID selected, this line throws after a successful read.
-                dataList.Text = this.cbUIDListforInfo.SelectedItem.ToString() + "  Block" + startBlock.ToString() + " - Block" + this.cbEndBlockNum.SelectedIndex.ToString();
+                // In non-address mode with no UID selected, the title starts with the block range.
+                dataList.Text = Convert.ToString(this.cbUIDListforInfo.SelectedItem) + "  Block" + startBlock.ToString() + " - Block" + this.cbEndBlockNum.SelectedIndex.ToString();
                 dataString = ByteArrayToHexString(blockData).Replace(" ", "");
                 for (blockIndex = startBlock; blockIndex < this.cbEndBlockNum.SelectedIndex + 1; blockIndex++)
                 {
@@ -749,7 +748,12 @@ namespace DL810Demo
             {
                 scanModeParam[6] = 0x80;
                 // The custom mark is parsed as decimal, not hex. Text outside 0 to 255 makes
-                // Convert.ToByte throw.
+                // Convert.ToByte throw; an empty box is asked for.
+                if (this.tbScanModeCoustomSpaceMark.Text == "")
+                {
+                    MessageBox.Show("Input Correct Data");
+                    return;
+                }
                 scanModeParam[7] = Convert.ToByte(this.tbScanModeCoustomSpaceMark.Text);
             }
             if (!this.checkBScanModeCoustomEndMark.Checked)
@@ -759,6 +763,11 @@ namespace DL810Demo
             else
             {
                 scanModeParam[8] = 0x80;
+                if (this.tbScanModeCoustomEndMark.Text == "")
+                {
+                    MessageBox.Show("Input Correct Data");
+                    return;
+                }
                 scanModeParam[9] = Convert.ToByte(this.tbScanModeCoustomEndMark.Text);
             }
             scanModeParam[10] = 0;
@@ -951,6 +960,11 @@ namespace DL810Demo
                 return;
             }
             cmdString = this.tbCmdTramsparentRead.Text.Replace(" ", "");
+            if (cmdString.Length < 2)
+            {
+                MessageBox.Show("Command Too Short");
+                return;
+            }
             cmdData = new byte[cmdString.Length / 2];
             // The first typed byte is treated as the command length and is not sent as data. The
             // remaining bytes become the payload, and its length is passed separately.

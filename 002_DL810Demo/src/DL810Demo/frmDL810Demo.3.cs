@@ -119,6 +119,7 @@ namespace DL810Demo
             if (false == GetCurrentUsePort())
             { 
                 MessageBox.Show("Open ComPort, Please");
+                return;
             }
             // The combo index is zero-based, so index 0 sets a block size of 1 byte.
             blockSize = (byte)(cbUserBlockSizeSet.SelectedIndex + 1);
@@ -135,6 +136,7 @@ namespace DL810Demo
             if (false == GetCurrentUsePort())
             {
                 MessageBox.Show("Open ComPort, Please");
+                return;
             }
             result = StaticClassReaderA.GetUserDefinedBlocklength(ref readerAddr,ref blockSize, portIndex);
             if (result == 0)
@@ -185,6 +187,7 @@ namespace DL810Demo
             if (false == GetCurrentUsePort())
             {
                 MessageBox.Show("Open ComPort, Please");
+                return;
             }
 
             StartBlockNum = (byte)cbUserBlockNumber.SelectedIndex;
@@ -238,6 +241,7 @@ namespace DL810Demo
             if (false == GetCurrentUsePort())
             {
                 MessageBox.Show("Open ComPort, Please");
+                return;
             }
 
             if (rbtnUserAddressMode.Checked == true && (cbUserUidList.Items.Count == 0 || cbUserUidList.SelectedItem == null))
@@ -307,6 +311,7 @@ namespace DL810Demo
             if (false == GetCurrentUsePort())
             {
                 MessageBox.Show("Open ComPort, Please");
+                return;
             }
             // The text must be exactly two hex characters per byte of the size last read with the
             // get button.

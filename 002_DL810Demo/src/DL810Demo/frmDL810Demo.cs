@@ -409,9 +409,9 @@ namespace DL810Demo
 				if (result == 0)
 				{
 					cbAlreadyOpenedPortList.Items.Add ( "COM" + tComPortNum.ToString() );
-					// When the list was empty, SelectedIndex is -1, so +1 selects the new first
-					// item. That selection change triggers a reader-info refresh.
-					cbAlreadyOpenedPortList.SelectedIndex = cbAlreadyOpenedPortList.SelectedIndex + 1;
+					// The new port, last in the list, is selected. That selection change triggers a
+					// reader-info refresh.
+					cbAlreadyOpenedPortList.SelectedIndex = cbAlreadyOpenedPortList.Items.Count - 1;
 					StatusBar1.Panels[1].Text = "COM"+tComPortNum.ToString();
 				}
 				else
@@ -485,6 +485,7 @@ namespace DL810Demo
 			if (result == 0)
 			{
 				cbAlreadyOpenedPortList.Items.Remove ("COM"+portIndex.ToString());
+				AlreadyOpenPortList.Remove (portIndex);
 				if (cbAlreadyOpenedPortList.Items.Count != 0)
 				{
 					cbAlreadyOpenedPortList.SelectedIndex = 0;
@@ -493,7 +494,6 @@ namespace DL810Demo
 					string	tempStr = cbAlreadyOpenedPortList.SelectedItem.ToString();
 					// The next remaining port becomes current.
 					portIndex = Convert.ToInt16 (tempStr.Substring(3, tempStr.Length-3));
-					AlreadyOpenPortList.Remove (portIndex);
 				}
 				else
 				{	
@@ -636,9 +636,8 @@ namespace DL810Demo
 				return;
 			}
 
-			// Only the first two hex digits are parsed. A one-character entry makes Substring
-			// throw.
-			comAddress = Convert.ToByte( tbAddressToWrite.Text.Substring(0,2), 16 );
+			// The box takes at most two hex digits; one digit gives an address below 0x10.
+			comAddress = Convert.ToByte( tbAddressToWrite.Text, 16 );
 			result = StaticClassReaderA.WriteComAdr ( ref readerAddr, ref comAddress, portIndex);
 			if (result == 0)
 			{
@@ -801,7 +800,7 @@ namespace DL810Demo
 			}
 
 			// The TX/RX box is bit 1 and the RX-only box is bit 0, so both checked gives 3. The
-			// value is sent as-is; the status display maps 1, 2 and 3 to its own labels.
+			// status display shows 1, 2 and 3 with the same meaning.
 			receiveChannel = (byte)(	(checkBSetRTXChannel.Checked?1:0)*2 + (checkBSetRXChannel.Checked?1:0)	);
 			result = StaticClassReaderA.SetReceiveChannel ( ref readerAddr, ref receiveChannel, portIndex );
 			
@@ -830,11 +829,11 @@ namespace DL810Demo
 				}
 				else if (receiveChannel == 0x02)
 				{
-					tbReceiveChannelStatus.Text = "TX/RX + RXOnly";
+					tbReceiveChannelStatus.Text = "TX/RX";
 				}
 				else if (receiveChannel == 0x03)
 				{
-					tbReceiveChannelStatus.Text = "TX/RX";
+					tbReceiveChannelStatus.Text = "TX/RX + RXOnly";
 				}
 			}
 
@@ -905,14 +904,13 @@ namespace DL810Demo
 				return;
 			}
 
-			if ((rbAddressMode.Checked) && ((cbUIDListforInfo.Items.Count == 0) || (cbUIDListforInfo.SelectedItem == null)) )
+			if ((cbUIDListforInfo.Items.Count == 0) || (cbUIDListforInfo.SelectedItem == null))
 			{
 				MessageBox.Show ("Select UID");
 				return;
 			}
 			
-			// This line is reached even when address mode is off. With no UID selected,
-			// SelectedItem is null and ToString throws.
+			// Stay Quiet always sends the selected UID, whatever the address mode.
 			uidBytes = HexStringToByteArray(cbUIDListforInfo.SelectedItem.ToString());
 			result = StaticClassReaderA.StayQuiet ( ref readerAddr, uidBytes, ref aflagStayQuiet, portIndex );
 			AddCmdLog (btnStayQuite.Text, result, aflagStayQuiet);
@@ -931,7 +929,7 @@ namespace DL810Demo
 				return;
 			}
 
-			if ((rbAddressMode.Checked) && ((cbUIDListforInfo.Items.Count == 0) || (cbUIDListforInfo.SelectedItem == null)) )
+			if ((cbUIDListforInfo.Items.Count == 0) || (cbUIDListforInfo.SelectedItem == null))
 			{
 				MessageBox.Show ("Select UID");
 				return;

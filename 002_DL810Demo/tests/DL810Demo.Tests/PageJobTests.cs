@@ -35,6 +35,11 @@ namespace DL810Demo.Tests
             {
                 d.ShowTab("tpScanMode");
                 TextBox data = d.Ctl<TextBox>("tbScanModeData");
+                // A custom mark left empty is asked for before scan mode starts.
+                d.Ctl<CheckBox>("checkBScanModeCoustomSpaceMark").Checked = true;
+                d.ClickConfirmed("btnStartScanMode");
+                Assert.True(d.Ctl<Button>("btnStartScanMode").Enabled);
+                d.Ctl<CheckBox>("checkBScanModeCoustomSpaceMark").Checked = false;
                 d.Click("btnStartScanMode");
                 Assert.True(d.WaitFor(() => data.Text.Contains("03 10 20 30 40 50 08 E0 0D 0A")));
                 d.Click("btnDisplayOff");
@@ -167,6 +172,9 @@ namespace DL810Demo.Tests
                 d.SetText("btnCmdTransparentSpecifyResponeTime", "0010 20 06");
                 d.Click("btnTransparentSpecifyResponeTime");
                 Assert.Equal("00 11 22 33 44 ", d.Text("tbResponeTransparentSpecifyResponeTime"));
+                d.SetText("tbCmdTramsparentRead", "2");
+                d.ClickConfirmed("btnTransparentRead");
+                Assert.Equal("", d.Text("tbResponeTramsparentRead"));
                 d.SetText("tbCmdTramsparentRead", "99");
                 d.Click("btnTransparentRead");
                 Assert.EndsWith("Send: ISO error Commands  not supported ", d.Status());

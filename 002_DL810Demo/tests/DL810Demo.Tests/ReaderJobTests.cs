@@ -52,7 +52,7 @@ namespace DL810Demo.Tests
         {
             using (FormDriver d = new FormDriver())
             {
-                d.SetText("tbAddressToWrite", "05");
+                d.SetText("tbAddressToWrite", "5");
                 d.Click("btnWriteAddress");
                 string shown = d.Text("tbReadInfoAddr");
                 string log = d.Status();
@@ -175,6 +175,7 @@ namespace DL810Demo.Tests
                 d.Click("btnGetReceiveChannelStatus");
                 string shown = d.Text("tbReceiveChannelStatus");
                 d.Ctl<CheckBox>("checkBSetRTXChannel").Checked = true;
+                d.Ctl<CheckBox>("checkBSetRXChannel").Checked = false;
                 d.Click("btnSetReceiveChannel");
                 d.Click("btnGetReceiveChannelStatus");
                 Assert.Equal("RXOnly", shown);

@@ -130,6 +130,11 @@ namespace DL810Demo.Tests
                 Assert.Equal("02102030405007E0  Block1 - Block3", dialog.Text);
                 Assert.Equal(3, dialog.ListView1.Items.Count);
                 Assert.Equal("00 CAFEBABE", dialog.ListView1.Items[1].SubItems[1].Text);
+                // Without an address the first ready tag answers, and no UID heads the title.
+                d.Click("rbNonAddressMode");
+                d.Combo("cbUIDListforInfo").SelectedIndex = -1;
+                d.Click("btnReadMultiBlock");
+                Assert.Equal("  Block1 - Block3", Application.OpenForms.OfType<frmMultipleBlockDataList>().Last().Text);
             }
         }
 
@@ -165,6 +170,13 @@ namespace DL810Demo.Tests
         {
             using (FormDriver d = new FormDriver())
             {
+                // Select and Stay Quiet always address a tag, so with no UID listed they ask for one.
+                d.Click("btnNewInventoryScanNoAFI");
+                d.Click("btnContinueInventoryScanNoAFI");
+                d.Click("rbNonAddressMode");
+                d.ClickConfirmed("btnSelect");
+                d.ClickConfirmed("btnStayQuite");
+                d.Click("rbAddressMode");
                 d.PickTag("04");
                 d.Click("btnStayQuite");
                 Assert.EndsWith("Stay Quiet: successfully ", d.Status());
