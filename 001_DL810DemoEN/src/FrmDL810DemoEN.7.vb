@@ -126,15 +126,11 @@ Partial Public Class FrmDL810DemoEN
         End If
 
         '{$ Check Block Numbers
-        If cbbBeginBlok.SelectedIndex < 0 Then
+        If cbbBeginBlok.SelectedIndex < 0 Or cbbEndBlockNum.SelectedIndex < cbbBeginBlok.SelectedIndex Then
             MessageBox.Show("Block number error", "Information")
             Exit Sub
         End If
         byBlockNo = cbbBeginBlok.SelectedIndex '0~59
-        If cbbEndBlockNum.SelectedIndex < byBlockNo Then
-            MessageBox.Show("Block number error", "Information")
-            Exit Sub
-        End If
         ' The range is inclusive, e.g. start 2 and end 5 read 4 blocks. The end-before-start check
         ' above keeps this at least 1.
         byteActualBlockNum = cbbEndBlockNum.SelectedIndex - byBlockNo + 1         '1~60
