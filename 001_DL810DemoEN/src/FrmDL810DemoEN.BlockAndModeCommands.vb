@@ -1,4 +1,4 @@
-Imports DL810_5510MUL.ReaderA
+Imports ReaderA
 Imports System.IO.Ports
 
 Partial Public Class FrmDL810DemoEN
