@@ -10,11 +10,11 @@ Partial Public Class FrmDL810DemoEN
 
     Private Sub btnLcokBlock_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLcokBlock.Click
         Dim ret As Integer
-        Dim RfChannel As Byte = 0
+        Dim uidpara As Byte = 0
         Dim uidlng() As Byte = {0, 0, 0, 0, 0, 0, 0, 0}
-        Dim com_adr As Byte = 0
+        Dim errorCode As Byte = 0
         Dim blknum As Byte = 0     'block No.(0~59) 
-        ret = 48
+        ret = communicationErr
 
         If (MessageBox.Show(Me, "Lock Block ?", "Lock", MessageBoxButtons.OKCancel) = Windows.Forms.DialogResult.Cancel) Then
             Exit Sub
@@ -29,7 +29,7 @@ Partial Public Class FrmDL810DemoEN
         If rdbAddressMode.Checked = True Then
             uidlng = HexStringToByteArray(cbbUIDListforInfo.SelectedItem.ToString)
         End If
-        RfChannel = GetState(cbbWriteType.Text)
+        uidpara = GetState(cbbWriteType.Text)
         ' The combo index is the block number. With nothing selected, -1 does not fit a Byte, so
         ' the user is asked for a block.
         If cbbBlockNumToOperation.SelectedIndex < 0 Then
@@ -39,9 +39,9 @@ Partial Public Class FrmDL810DemoEN
         blknum = cbbBlockNumToOperation.SelectedIndex
 
         '{$ Communication with Reader
-        ret = StaticClassReaderA.LockBlock(readerAddr, RfChannel, uidlng, blknum, com_adr, PortIndex)
+        ret = StaticClassReaderA.LockBlock(readerAddr, uidpara, uidlng, blknum, errorCode, portIndex)
 
-        AddCmdLog("Lock Block", ret, com_adr)
+        AddCmdLog("Lock Block", ret, errorCode)
 
 
     End Sub
@@ -49,8 +49,8 @@ Partial Public Class FrmDL810DemoEN
     Private Sub btnWriteSingleBlock_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWriteSingleBlock.Click
         ' 功能：写一个指定的数据块
         Dim uidpara As Byte = 0
-        Dim com_adr As Byte = 0
-        Dim ret As Integer = 48
+        Dim errorCode As Byte = 0
+        Dim ret As Integer = communicationErr
         Dim byteBlockNo As Byte = 0
         Dim uidlng() As Byte = {0, 0, 0, 0, 0, 0, 0, 0}
         Dim writedata() As Byte
@@ -87,10 +87,10 @@ Partial Public Class FrmDL810DemoEN
 
 
         '{$ Communication with Reader
-        ret = StaticClassReaderA.WriteSingleBlock(readerAddr, uidpara, uidlng, byteBlockNo, writedata, com_adr, PortIndex)
+        ret = StaticClassReaderA.WriteSingleBlock(readerAddr, uidpara, uidlng, byteBlockNo, writedata, errorCode, portIndex)
 
         '{$ Display
-        AddCmdLog("Write Single Block", ret, com_adr)
+        AddCmdLog("Write Single Block", ret, errorCode)
 
     End Sub
 
@@ -107,8 +107,8 @@ Partial Public Class FrmDL810DemoEN
     Private Sub btnReadMultiBlock_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReadMultiBlock.Click
         ' 功能：读取一串指定的数据块
         Dim uidpara As Byte = 0
-        Dim com_adr As Byte = 0
-        Dim ret As Integer = 48
+        Dim errorCode As Byte = 0
+        Dim ret As Integer = communicationErr
 
         '{$ Multi-Block Parameter 
         Dim byBlockNo As Byte = 0 'firstblknum
@@ -165,7 +165,7 @@ Partial Public Class FrmDL810DemoEN
         End If
 
         '{$ Communication with Reader
-        ret = StaticClassReaderA.ReadMultipleBlock(readerAddr, uidpara, uidlng, byBlockNo, byteActualBlockNum, byteGettedBlockNum, secByte, com_adr, PortIndex)
+        ret = StaticClassReaderA.ReadMultipleBlock(readerAddr, uidpara, uidlng, byBlockNo, byteActualBlockNum, byteGettedBlockNum, secByte, errorCode, portIndex)
 
         Dim tmpData As String
         ' Results are shown only when ret is 0; the log records every outcome.
@@ -184,7 +184,7 @@ Partial Public Class FrmDL810DemoEN
             Next
             frmMultiBlock.Show()
         End If
-        AddCmdLog("ReadMultipleBlocks", ret, com_adr)
+        AddCmdLog("ReadMultipleBlocks", ret, errorCode)
     End Sub
 
 #End Region
@@ -225,26 +225,26 @@ Partial Public Class FrmDL810DemoEN
 
     Private Sub btnSetUserBlockSize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetUserBlockSize.Click
         ' 功能：设置block大小
-        Dim ret As Integer = 48
+        Dim ret As Integer = communicationErr
         Dim ulen As Byte = 0
 
         ' Index 0 means 1 byte per block.
         ulen = cbUserBlockSizeSet.SelectedIndex + 1
 
         '{$ Communication with Reader
-        ret = StaticClassReaderA.SetUserDefinedBlockLength(readerAddr, ulen, PortIndex)
+        ret = StaticClassReaderA.SetUserDefinedBlockLength(readerAddr, ulen, portIndex)
 
         AddCmdLog("Set Defined Block Length", ret)
     End Sub
 
     Private Sub btnGetUserBlockSize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGetUserBlockSize.Click
         'function:获得block大小
-        Dim ret As Integer = 48
+        Dim ret As Integer = communicationErr
         Dim ulen As Byte = 0
         tbUserBlockSizeGet.Text = ""
 
         '{$ Communication with Reader
-        ret = StaticClassReaderA.GetUserDefinedBlocklength(readerAddr, ulen, PortIndex)
+        ret = StaticClassReaderA.GetUserDefinedBlocklength(readerAddr, ulen, portIndex)
 
         If ret = 0 Then
             ' Shown as two decimal digits after a leading space, e.g. 8 becomes " 08".
@@ -261,7 +261,7 @@ Partial Public Class FrmDL810DemoEN
         'function : 读取指定的ISO15693 block
         Dim uidparam As Byte = 0
         Dim errorCode As Byte = 0
-        Dim ret As Integer = 48
+        Dim ret As Integer = communicationErr
 
         '{$ initial variable
         Dim blknum As Byte = 0
@@ -291,7 +291,7 @@ Partial Public Class FrmDL810DemoEN
             End If
 
             '{$ Communication with Reader
-            ret = StaticClassReaderA.CustomizedReadSingleBlock(readerAddr, uidparam, uid, blknum, secByte, errorCode, PortIndex)
+            ret = StaticClassReaderA.CustomizedReadSingleBlock(readerAddr, uidparam, uid, blknum, secByte, errorCode, portIndex)
 
             If ret = 0 Then
                 ' The result keeps one byte more than the block size. The display then puts a
@@ -304,8 +304,8 @@ Partial Public Class FrmDL810DemoEN
         Catch
         End Try
 
-        ' If an exception is caught before the reader call, ret is still 48, and that value is
-        ' logged.
+        ' If an exception is caught before the reader call, ret is still communicationErr, and that
+        ' is logged.
         AddCmdLog("Read Single Block", ret, errorCode)
     End Sub
 
@@ -313,7 +313,7 @@ Partial Public Class FrmDL810DemoEN
         ' 功能：写一个指定的数据块
         Dim uidparam As Byte = 0
         Dim errorCode As Byte = 0
-        Dim ret As Integer = 48
+        Dim ret As Integer = communicationErr
 
         '{$ initial variable
         Dim blknum As Byte = 0
@@ -355,7 +355,7 @@ Partial Public Class FrmDL810DemoEN
             End If
 
             '{$ Communication with Reader
-            ret = StaticClassReaderA.CustomizedWriteSingleBlock(readerAddr, uidparam, uid, blknum, secByte, UserDefineBlockSize, errorCode, PortIndex)
+            ret = StaticClassReaderA.CustomizedWriteSingleBlock(readerAddr, uidparam, uid, blknum, secByte, UserDefineBlockSize, errorCode, portIndex)
 
         Catch
         End Try
@@ -369,7 +369,7 @@ Partial Public Class FrmDL810DemoEN
         ' 功能：读取一串指定的数据块
         Dim uidparam As Byte = 0
         Dim errorCode As Byte = 0
-        Dim ret As Integer = 48
+        Dim ret As Integer = communicationErr
 
         '{$ Multi-Block Parameter 
         Dim byBlockNo As Byte = 0 'firstblknum
@@ -412,7 +412,7 @@ Partial Public Class FrmDL810DemoEN
         End If
 
         '{$ Communication with Reader
-        ret = StaticClassReaderA.CustomizedReadMultipleBlock(readerAddr, uidparam, uid, byBlockNo, byteActualBlockNum, secByte, errorCode, PortIndex)
+        ret = StaticClassReaderA.CustomizedReadMultipleBlock(readerAddr, uidparam, uid, byBlockNo, byteActualBlockNum, secByte, errorCode, portIndex)
 
         Dim tmpData As String
         Dim tmpstr As String
@@ -433,14 +433,13 @@ Partial Public Class FrmDL810DemoEN
 
     Private Sub cbbUserMaxBlockNum_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbbUserMaxBlockNum.SelectedIndexChanged
         Try
-            Dim i As Integer = 0
             Dim max_block As Byte = cbbUserMaxBlockNum.SelectedIndex
             ' Item index equals block number, since the handlers send SelectedIndex as the block
             ' number. The list runs up to and including the selected maximum.
             cbbUserBlockNumber.Items.Clear()
             cbbUserStartBlockNumber.Items.Clear()
             cbbUserEndBlockNumber.Items.Clear()
-            For blockNo As Integer = i To max_block
+            For blockNo As Integer = 0 To max_block
                 cbbUserBlockNumber.Items.Add(blockNo)
                 cbbUserStartBlockNumber.Items.Add(blockNo)
                 cbbUserEndBlockNumber.Items.Add(blockNo.ToString)
@@ -459,7 +458,7 @@ Partial Public Class FrmDL810DemoEN
     Private Sub btnTransparentRead_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTransparentRead.Click
         ' 功能：读卡器透明传输命令 用于调试
         Dim resbuf(255) As Byte
-        Dim ret As Integer = 48
+        Dim ret As Integer = communicationErr
         Dim errorCode As Byte = 0
         Dim cmdCode As Byte = 0
         Dim reslen As Byte = 0
@@ -489,7 +488,7 @@ Partial Public Class FrmDL810DemoEN
         uIcharCmdPara = HexStringToByteArray(buftmp)
 
         '{$ Communication with Reader
-        ret = StaticClassReaderA.TransparentRead(readerAddr, cmdCode, uIcharCmdPara.Length, uIcharCmdPara, reslen, resbuf, errorCode, PortIndex)
+        ret = StaticClassReaderA.TransparentRead(readerAddr, cmdCode, uIcharCmdPara.Length, uIcharCmdPara, reslen, resbuf, errorCode, portIndex)
 
         '{ Get Command Field
         System.Array.Resize(resbuf, reslen)
@@ -510,7 +509,7 @@ Partial Public Class FrmDL810DemoEN
 
         Dim resbuf(256) As Byte
         Dim responetime(2) As Byte
-        Dim ret As Integer = 48
+        Dim ret As Integer = communicationErr
         Dim errorCode As Byte = 0
         Dim cmdCode As Byte = 0
         Dim reslen As Byte = 0
@@ -540,7 +539,7 @@ Partial Public Class FrmDL810DemoEN
         uIcharCmdPara = HexStringToByteArray(buftmp.Substring(6, buftmp.Length - 6))
 
         '{$ Communication with Reader
-        ret = StaticClassReaderA.TransparentCustomizedCmd(readerAddr, responetime, cmdCode, uIcharCmdPara.Length, uIcharCmdPara, reslen, resbuf, errorCode, PortIndex)
+        ret = StaticClassReaderA.TransparentCustomizedCmd(readerAddr, responetime, cmdCode, uIcharCmdPara.Length, uIcharCmdPara, reslen, resbuf, errorCode, portIndex)
 
         '{$ Get Command Field
         System.Array.Resize(resbuf, reslen)
@@ -559,7 +558,7 @@ Partial Public Class FrmDL810DemoEN
 
         Dim resbuf(256) As Byte
         Dim ID(4) As Byte
-        Dim ret As Integer = 48
+        Dim ret As Integer = communicationErr
         Dim errorCode As Byte = 0
         Dim cmdCode As Byte = 0
         Dim reslen As Byte = 0
@@ -589,7 +588,7 @@ Partial Public Class FrmDL810DemoEN
         uIcharCmdPara = HexStringToByteArray(buftmp.Substring(10, buftmp.Length - 10))
 
         '{$ Communication with Reader
-        ret = StaticClassReaderA.TransparentWrite(readerAddr, ID, cmdCode, uIcharCmdPara.Length, uIcharCmdPara, reslen, resbuf, errorCode, PortIndex)
+        ret = StaticClassReaderA.TransparentWrite(readerAddr, ID, cmdCode, uIcharCmdPara.Length, uIcharCmdPara, reslen, resbuf, errorCode, portIndex)
 
         '{$ get command field
         System.Array.Resize(resbuf, reslen)
@@ -617,7 +616,7 @@ Partial Public Class FrmDL810DemoEN
     Private Sub btnStartScanMode_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnStartScanMode.Click
         Dim ret As Integer
         Dim ScanParam(10) As Byte
-        ret = 48
+        ret = communicationErr
 
         ' Byte 0 = 1 switches scan mode on; GetScanModeSetting treats 1 in byte 0 as active.
         ScanParam(0) = 1 '1.  Turn on Scan Mode
@@ -712,7 +711,7 @@ Partial Public Class FrmDL810DemoEN
         ScanParam(10) = 0
 
         '{$ Communication with Reader
-        ret = StaticClassReaderA.SetScanMode(readerAddr, ScanParam, PortIndex)
+        ret = StaticClassReaderA.SetScanMode(readerAddr, ScanParam, portIndex)
 
         ' Polling and the button states change only when the reader accepted the settings.
         If ret = 0 Then
@@ -734,8 +733,8 @@ Partial Public Class FrmDL810DemoEN
         ' decoding.
         Dim ReadBuf(40 * 1024) As Byte '40K
         Dim ReadLen As Integer = 0
-        ret = 48
-        ret = StaticClassReaderA.ReadScanModeData(ReadBuf, ReadLen, PortIndex)
+        ret = communicationErr
+        ret = StaticClassReaderA.ReadScanModeData(ReadBuf, ReadLen, portIndex)
         If ret = 0 Then
             System.Array.Resize(ReadBuf, ReadLen)
             If rdbScanModeHex.Checked = True Then
@@ -817,14 +816,14 @@ Partial Public Class FrmDL810DemoEN
     Private Sub GetScanModeSetting()
         Dim ret As Integer
         Dim ScanParams(10) As Byte
-        ret = 48
+        ret = communicationErr
 
         ' Polling stops before the status query so no tick reads scan data meanwhile. It resumes
         ' below only if the reader reports scan mode on.
         fIsScanMode = False
         timerScanMode.Enabled = False
 
-        ret = StaticClassReaderA.GetScanModeStatus(readerAddr, ScanParams, PortIndex)
+        ret = StaticClassReaderA.GetScanModeStatus(readerAddr, ScanParams, portIndex)
 
 
         If ret = 0 Then
