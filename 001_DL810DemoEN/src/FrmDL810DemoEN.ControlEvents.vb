@@ -14,7 +14,7 @@ Partial Public Class FrmDL810DemoEN
         ' a custom mark is used.
         ReDim btScanParam(10)
 
-        returnValue = 48
+        returnValue = communicationErr
         ' Polling stops before the command is sent and resumes only if the reader returns nonzero.
         timerScanMode.Enabled = False
         ' Byte 0 stays 0 for this call, which is logged as ExitScanMode.

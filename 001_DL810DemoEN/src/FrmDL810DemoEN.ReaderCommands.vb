@@ -327,9 +327,9 @@ Partial Public Class FrmDL810DemoEN
     ''' </summary>
     Private Sub btnOpenComPort_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpenComPort.Click
         Dim port As Integer = -1
-        ' 48 is the value logged by the Finally block when neither open call returns. This happens
-        ' when an exception is thrown or the method exits before opening.
-        Dim result As Integer = 48
+        ' communicationErr is logged by the Finally block when neither open call returns. This
+        ' happens when an exception is thrown or the method exits before opening.
+        Dim result As Integer = communicationErr
 
         Try
             btnOpenComPort.Enabled = False

@@ -136,7 +136,7 @@ Partial Public Class FrmDL810DemoEN
 
     '添加一般的标签命令的例子，以 Invenory命令为例。中文调试模式下，所有例子完全相同
     Private Sub btnInventoryNoAFI_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnInventoryWithAFI.Click, btnInventoryNoAFI.Click, btnUserInventoryWithAFI.Click, btnUserInventoryNoAFI.Click
-        Dim iRet As Integer = 48
+        Dim iRet As Integer = communicationErr
         Dim tempAFI As Byte = 0
         Dim CardNum As Byte = 0
         ' uidtmp(8) holds 9 bytes: a leading byte and then the UID. Substring(2, 16) keeps only
@@ -195,7 +195,7 @@ Partial Public Class FrmDL810DemoEN
     End Sub
 
     Private Sub btnNewInventoryScanNoAFI_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNewInventoryScanNoAFI.Click, btnContinueInventoryScanNoAFI.Click, btnNewInventoryScanWithAFI.Click, btnContinueInventoryScanWithAFI.Click, btnUserNewInventoryScanNoAFI.Click, btnUserContinueInventoryScanNoAFI.Click, btnUserNewInventoryScanWithAFI.Click, btnUserContinueInventoryScanWithAFI.Click
-        Dim iRet As Integer = 48
+        Dim iRet As Integer = communicationErr
         ' The state starts at 6, a new scan without AFI. Continue without AFI is 2, new with AFI
         ' is 7, and continue with AFI is 3. The user page's buttons take the states of their
         ' counterparts. Buttons that match no branch below keep 6.
@@ -421,7 +421,7 @@ Partial Public Class FrmDL810DemoEN
     End Sub
 
     Private Sub btnGetSystemInfo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnGetSystemInfo.Click
-        Dim iRet As Integer = 48
+        Dim iRet As Integer = communicationErr
         Dim blockNum As Byte = 0
         Dim TempDSFID As Byte = 0
         Dim TempAFI As Byte = 0
@@ -537,7 +537,7 @@ Partial Public Class FrmDL810DemoEN
     End Sub
 
     Private Sub btnWriteAFI_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnWriteAFI.Click
-        Dim iRet As Integer = 48
+        Dim iRet As Integer = communicationErr
         Dim state As Byte = 0
         Dim tempUID() As Byte = {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0}
         Dim tengAFI As Byte = 0
@@ -563,7 +563,7 @@ Partial Public Class FrmDL810DemoEN
     End Sub
 
     Private Sub btnLockAFI_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnLockAFI.Click
-        Dim iRet As Integer = 48
+        Dim iRet As Integer = communicationErr
         Dim state As Byte = 0
         Dim tempUID() As Byte = {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0}
         Dim blockNum As Byte = 0
@@ -584,7 +584,7 @@ Partial Public Class FrmDL810DemoEN
     End Sub
 
     Private Sub btnWriteDSFID_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnWriteDSFID.Click
-        Dim iRet As Integer = 48
+        Dim iRet As Integer = communicationErr
         Dim state As Byte = 0
         Dim tempUID() As Byte = {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0}
         Dim tempDSFID As Byte = 0
@@ -609,7 +609,7 @@ Partial Public Class FrmDL810DemoEN
     End Sub
 
     Private Sub btnLockDSFID_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnLockDSFID.Click
-        Dim iRet As Integer = 48
+        Dim iRet As Integer = communicationErr
         Dim state As Byte = 0
         Dim tempUID() As Byte = {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0}
         Dim blockNum As Byte = 0
@@ -629,7 +629,7 @@ Partial Public Class FrmDL810DemoEN
     End Sub
 
     Private Sub btnSelect_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSelect.Click
-        Dim iRet As Integer = 48
+        Dim iRet As Integer = communicationErr
         Dim blockNum As Byte = 0
         Dim uintTemp(7) As Byte
         If cbbUIDListforInfo.Items.Count = 0 Or cbbUIDListforInfo.SelectedItem Is Nothing Then
@@ -643,7 +643,7 @@ Partial Public Class FrmDL810DemoEN
     End Sub
 
     Private Sub btnStayQuite_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnStayQuite.Click
-        Dim iRet As Integer = 48
+        Dim iRet As Integer = communicationErr
         Dim blockNum As Byte = 0
         Dim uintTemp(7) As Byte
         If (cbbUIDListforInfo.Items.Count = 0 Or cbbUIDListforInfo.SelectedItem Is Nothing) Then
@@ -656,7 +656,7 @@ Partial Public Class FrmDL810DemoEN
     End Sub
 
     Private Sub bntSetActiveANT_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bntSetActiveANT.Click
-        Dim iRet As Integer = 48
+        Dim iRet As Integer = communicationErr
         Dim antSetting As Byte = 0
         ' Antennas 1 to 4 map to single bits 1, 2, 4 and 8. With none checked, 0 is sent.
         If rbANT1.Checked = True Then
@@ -672,7 +672,7 @@ Partial Public Class FrmDL810DemoEN
         AddCmdLog("Set Active Antenna", iRet)
     End Sub
     Private Sub btnSetReceiveChannel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSetReceiveChannel.Click
-        Dim iRet As Integer = 48
+        Dim iRet As Integer = communicationErr
         Dim channelSetting As Byte = 0
         ' RTX sets bit 1 and RX sets bit 0. For example, both checked give 3 and only RX gives 1.
         channelSetting = IIf(checkBSetRTXChannel.Checked, 1, 0) * 2 + IIf(checkBSetRXChannel.Checked, 1, 0)
@@ -702,7 +702,7 @@ Partial Public Class FrmDL810DemoEN
     End Sub
 
     Private Sub btnReadSingleBlock_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnReadSingleBlock.Click
-        Dim iRet As Integer = 48
+        Dim iRet As Integer = communicationErr
         Dim state As Byte = 0
         Dim readerStateSetting As Byte = 0
         Dim currentBlockNum As Byte
