@@ -53,7 +53,7 @@ Partial Public Class FrmDL810DemoEN
         s = s.Replace(" ", "")
         Dim buffer((s.Length / 2) - 1) As Byte
         For i As Integer = 0 To s.Length - 2 Step 2
-            buffer(i / 2) = CByte(Convert.ToByte(s.Substring(i, 2), 16))
+            buffer(i / 2) = Convert.ToByte(s.Substring(i, 2), 16)
         Next
         Return buffer
     End Function
@@ -118,7 +118,7 @@ Partial Public Class FrmDL810DemoEN
         Dim state As Byte
         Dim uidtmp() As Byte
         Dim tempUID() As Byte = {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0}
-        Dim tempDSFID As Byte
+        Dim errorCode As Byte
         Dim iRet As Byte
         uidtmp = tempUID
 
@@ -129,7 +129,7 @@ Partial Public Class FrmDL810DemoEN
         Else
             uidtmp = HexStringToByteArray(cbbUIDListforInfo.SelectedItem.ToString)
             state = GetState()
-            iRet = ReaderA.StaticClassReaderA.ResetToReady(readerAddr, state, uidtmp, tempDSFID, portIndex)
+            iRet = ReaderA.StaticClassReaderA.ResetToReady(readerAddr, state, uidtmp, errorCode, portIndex)
             AddCmdLog("ResetToReady", iRet)
         End If
     End Sub
@@ -422,12 +422,12 @@ Partial Public Class FrmDL810DemoEN
 
     Private Sub btnGetSystemInfo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnGetSystemInfo.Click
         Dim iRet As Integer = communicationErr
-        Dim blockNum As Byte = 0
+        Dim errorCode As Byte = 0
         Dim TempDSFID As Byte = 0
         Dim TempAFI As Byte = 0
         Dim TempBlockSize As Byte = 0
         Dim TempBlockNum As Byte = 0
-        Dim TempFirmName As Byte
+        Dim TempInfoFlag As Byte
         Dim tempICReference As Byte = 0
         Dim tempMemorySize(1) As Byte
         Dim tempUid0(7) As Byte
@@ -435,16 +435,6 @@ Partial Public Class FrmDL810DemoEN
         Dim tempFirmNameInfo As String = "" '在状态行显示厂商信息
         Dim tagTypeStr As String = ""
 
-        Dim Info0(7) As Byte
-        Info0(0) = 0
-        Info0(1) = 0
-        Info0(2) = 0
-        Info0(3) = 0
-        Info0(4) = 0
-        Info0(5) = 0
-        Info0(6) = 0
-        Info0(7) = 0
-        tempUid0 = Info0
         tempUid = New Byte(7) {} '用于保存UDI根据读写器状态 仍然可以为零值
         tempMemorySize = New Byte(1) {}
         TempBlockSize = 0
@@ -464,7 +454,7 @@ Partial Public Class FrmDL810DemoEN
             ' tempUid.
             tempUid0 = HexStringToByteArray(cbbUIDListforInfo.SelectedItem.ToString)
         End If
-        iRet = ReaderA.StaticClassReaderA.GetSystemInformation(readerAddr, state, tempUid0, TempFirmName, tempUid, TempDSFID, TempAFI, tempMemorySize, tempICReference, blockNum, portIndex)
+        iRet = ReaderA.StaticClassReaderA.GetSystemInformation(readerAddr, state, tempUid0, TempInfoFlag, tempUid, TempDSFID, TempAFI, tempMemorySize, tempICReference, errorCode, portIndex)
 
         ' The fields are cleared after the call whatever it returned, so a failed read leaves them
         ' empty.
@@ -482,19 +472,19 @@ Partial Public Class FrmDL810DemoEN
             tbSystemInfo.Text = "UID0: " + ByteArrayToHexString(tempUid).Replace(" ", "")
             ' The first returned byte is a flag set. Bit 0 adds DSFID, bit 1 adds AFI, bit 2 adds
             ' memory size and bit 3 adds IC reference, each appended in that order.
-            If (TempFirmName And &H1) = &H1 Then
+            If (TempInfoFlag And &H1) = &H1 Then
                 tbSystemInfoData.Text = tbSystemInfoData.Text + " " + Convert.ToString(TempDSFID, 16).PadLeft(2, "0"c).ToUpper()
                 tbSystemInfo.Text = tbSystemInfo.Text + " DSFID: " + Convert.ToString(TempDSFID, 16).PadLeft(2, "0"c).ToUpper()
             End If
-            If (TempFirmName And &H2) = &H2 Then
+            If (TempInfoFlag And &H2) = &H2 Then
                 tbSystemInfoData.Text = tbSystemInfoData.Text + " " + Convert.ToString(TempAFI, 16).PadLeft(2, "0"c).ToUpper()
                 tbSystemInfo.Text = tbSystemInfo.Text + " AFI: " + Convert.ToString(TempAFI, 16).PadLeft(2, "0"c).ToUpper()
             End If
-            If (TempFirmName And &H4) = &H4 Then
+            If (TempInfoFlag And &H4) = &H4 Then
                 tbSystemInfoData.Text = tbSystemInfoData.Text + " " + ByteArrayToHexString(tempMemorySize).Replace(" ", "")
                 tbSystemInfo.Text = tbSystemInfo.Text + " MemorySize: " + ByteArrayToHexString(tempMemorySize).Replace(" ", "")
             End If
-            If (TempFirmName And &H8) = &H8 Then
+            If (TempInfoFlag And &H8) = &H8 Then
                 tbSystemInfoData.Text = tbSystemInfoData.Text + " " + Convert.ToString(tempICReference, 16).PadLeft(2, "0"c).ToUpper()
                 tbSystemInfo.Text = tbSystemInfo.Text + " ICReference: " + Convert.ToString(tempICReference, 16).PadLeft(2, "0"c).ToUpper()
             End If
@@ -533,15 +523,15 @@ Partial Public Class FrmDL810DemoEN
 
             StatusBar1.Panels(2).Text = tempFirmNameInfo + ",Type " + tagTypeStr + ", " + TempBlockSize.ToString + " Bytes/Block, " + TempBlockNum.ToString + " Blocks"
         End If
-        AddCmdLog("GetSystemInfomation", iRet, blockNum)
+        AddCmdLog("GetSystemInfomation", iRet, errorCode)
     End Sub
 
     Private Sub btnWriteAFI_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnWriteAFI.Click
         Dim iRet As Integer = communicationErr
         Dim state As Byte = 0
         Dim tempUID() As Byte = {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0}
-        Dim tengAFI As Byte = 0
-        Dim blockNum As Byte = 0
+        Dim tempAFI As Byte = 0
+        Dim errorCode As Byte = 0
 
         If rdbAddressMode.Checked And (cbbUIDListforInfo.Items.Count = 0 Or cbbUIDListforInfo.SelectedItem Is Nothing) Then
             MessageBox.Show("Select a UID", "Information")
@@ -551,22 +541,22 @@ Partial Public Class FrmDL810DemoEN
             MessageBox.Show("Input AFI", "Information")
             Return
         End If
-        tengAFI = Convert.ToByte(tbAFI.Text, 16)
+        tempAFI = Convert.ToByte(tbAFI.Text, 16)
         If rdbAddressMode.Checked Then
             tempUID = HexStringToByteArray(cbbUIDListforInfo.SelectedItem.ToString)
         End If
         ' cbbWriteType.Text decides whether 8 is added to the state; see
         ' GetState(writeType).
         state = GetState(cbbWriteType.Text)
-        iRet = ReaderA.StaticClassReaderA.WriteAFI(readerAddr, state, tempUID, tengAFI, blockNum, portIndex)
-        AddCmdLog("Wrtite AFI", iRet, blockNum)
+        iRet = ReaderA.StaticClassReaderA.WriteAFI(readerAddr, state, tempUID, tempAFI, errorCode, portIndex)
+        AddCmdLog("Wrtite AFI", iRet, errorCode)
     End Sub
 
     Private Sub btnLockAFI_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnLockAFI.Click
         Dim iRet As Integer = communicationErr
         Dim state As Byte = 0
         Dim tempUID() As Byte = {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0}
-        Dim blockNum As Byte = 0
+        Dim errorCode As Byte = 0
         ' Confirmation comes before the UID check, so cancelling exits without any reader command.
         If MessageBox.Show(Me, "Lock AFI ?", "Lock", MessageBoxButtons.OKCancel) = DialogResult.Cancel Then
             Exit Sub
@@ -579,8 +569,8 @@ Partial Public Class FrmDL810DemoEN
             tempUID = HexStringToByteArray(cbbUIDListforInfo.SelectedItem.ToString)
         End If
         state = GetState(cbbWriteType.Text)
-        iRet = ReaderA.StaticClassReaderA.LockAFI(readerAddr, state, tempUID, blockNum, portIndex)
-        AddCmdLog("Lock AFI", iRet, blockNum)
+        iRet = ReaderA.StaticClassReaderA.LockAFI(readerAddr, state, tempUID, errorCode, portIndex)
+        AddCmdLog("Lock AFI", iRet, errorCode)
     End Sub
 
     Private Sub btnWriteDSFID_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnWriteDSFID.Click
@@ -588,7 +578,7 @@ Partial Public Class FrmDL810DemoEN
         Dim state As Byte = 0
         Dim tempUID() As Byte = {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0}
         Dim tempDSFID As Byte = 0
-        Dim blockNum As Byte = 0
+        Dim errorCode As Byte = 0
 
         If rdbAddressMode.Checked And (cbbUIDListforInfo.Items.Count = 0 Or cbbUIDListforInfo.SelectedItem Is Nothing) Then
             MessageBox.Show("Select a UID", "Information")
@@ -603,8 +593,8 @@ Partial Public Class FrmDL810DemoEN
             tempUID = HexStringToByteArray(cbbUIDListforInfo.SelectedItem.ToString)
         End If
         state = GetState(cbbWriteType.Text)
-        iRet = ReaderA.StaticClassReaderA.WriteDSFID(readerAddr, state, tempUID, tempDSFID, blockNum, portIndex)
-        AddCmdLog("Write DSFID", iRet, blockNum)
+        iRet = ReaderA.StaticClassReaderA.WriteDSFID(readerAddr, state, tempUID, tempDSFID, errorCode, portIndex)
+        AddCmdLog("Write DSFID", iRet, errorCode)
 
     End Sub
 
@@ -612,7 +602,7 @@ Partial Public Class FrmDL810DemoEN
         Dim iRet As Integer = communicationErr
         Dim state As Byte = 0
         Dim tempUID() As Byte = {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0}
-        Dim blockNum As Byte = 0
+        Dim errorCode As Byte = 0
         If MessageBox.Show(Me, "Lock DSFID ?", "Lock", MessageBoxButtons.OKCancel) = DialogResult.Cancel Then
             Exit Sub
         End If
@@ -624,35 +614,35 @@ Partial Public Class FrmDL810DemoEN
             tempUID = HexStringToByteArray(cbbUIDListforInfo.SelectedItem.ToString)
         End If
         state = GetState(cbbWriteType.Text)
-        iRet = ReaderA.StaticClassReaderA.LockDSFID(readerAddr, state, tempUID, blockNum, portIndex)
-        AddCmdLog("Lock DSFID", iRet, blockNum)
+        iRet = ReaderA.StaticClassReaderA.LockDSFID(readerAddr, state, tempUID, errorCode, portIndex)
+        AddCmdLog("Lock DSFID", iRet, errorCode)
     End Sub
 
     Private Sub btnSelect_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSelect.Click
         Dim iRet As Integer = communicationErr
-        Dim blockNum As Byte = 0
-        Dim uintTemp(7) As Byte
+        Dim errorCode As Byte = 0
+        Dim tempUID(7) As Byte
         If cbbUIDListforInfo.Items.Count = 0 Or cbbUIDListforInfo.SelectedItem Is Nothing Then
             MessageBox.Show("Select a UID", "Information")
             Return
         End If
         ' The selected UID is parsed and sent whatever the addressing mode.
-        uintTemp = HexStringToByteArray(cbbUIDListforInfo.SelectedItem.ToString)
-        iRet = ReaderA.StaticClassReaderA.Select(readerAddr, uintTemp, blockNum, portIndex)
-        AddCmdLog("Select", iRet, blockNum)
+        tempUID = HexStringToByteArray(cbbUIDListforInfo.SelectedItem.ToString)
+        iRet = ReaderA.StaticClassReaderA.Select(readerAddr, tempUID, errorCode, portIndex)
+        AddCmdLog("Select", iRet, errorCode)
     End Sub
 
     Private Sub btnStayQuite_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnStayQuite.Click
         Dim iRet As Integer = communicationErr
-        Dim blockNum As Byte = 0
-        Dim uintTemp(7) As Byte
+        Dim errorCode As Byte = 0
+        Dim tempUID(7) As Byte
         If (cbbUIDListforInfo.Items.Count = 0 Or cbbUIDListforInfo.SelectedItem Is Nothing) Then
             MessageBox.Show("Select a UID", "Information")
             Return
         End If
-        uintTemp = HexStringToByteArray(cbbUIDListforInfo.SelectedItem.ToString)
-        iRet = ReaderA.StaticClassReaderA.StayQuiet(readerAddr, uintTemp, blockNum, portIndex)
-        AddCmdLog("StayQuiet", iRet, blockNum)
+        tempUID = HexStringToByteArray(cbbUIDListforInfo.SelectedItem.ToString)
+        iRet = ReaderA.StaticClassReaderA.StayQuiet(readerAddr, tempUID, errorCode, portIndex)
+        AddCmdLog("StayQuiet", iRet, errorCode)
     End Sub
 
     Private Sub bntSetActiveANT_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bntSetActiveANT.Click
@@ -704,9 +694,9 @@ Partial Public Class FrmDL810DemoEN
     Private Sub btnReadSingleBlock_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnReadSingleBlock.Click
         Dim iRet As Integer = communicationErr
         Dim state As Byte = 0
-        Dim readerStateSetting As Byte = 0
+        Dim errorCode As Byte = 0
         Dim currentBlockNum As Byte
-        Dim currentDataBlock As Byte = 0
+        Dim securityStatus As Byte = 0
         Dim TempDataRead() As Byte
         Dim tempUID() As Byte = {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0}
         If (rdbAddressMode.Checked And (cbbUIDListforInfo.Items.Count = 0 Or cbbUIDListforInfo.SelectedItem Is Nothing)) Then
@@ -728,13 +718,13 @@ Partial Public Class FrmDL810DemoEN
             tempUID = HexStringToByteArray(cbbUIDListforInfo.SelectedItem.ToString)
         End If
 
-        iRet = ReaderA.StaticClassReaderA.ReadSingleBlock(readerAddr, state, tempUID, currentBlockNum, currentDataBlock, TempDataRead, readerStateSetting, portIndex)
+        iRet = ReaderA.StaticClassReaderA.ReadSingleBlock(readerAddr, state, tempUID, currentBlockNum, securityStatus, TempDataRead, errorCode, portIndex)
         If iRet = 0 Then
             ' The extra byte returned with the block is shown first as two hex digits, then the
             ' block data.
-            tbDataReaded.Text = currentDataBlock.ToString("x2") + " " + ByteArrayToHexString(TempDataRead).Replace(" ", "")
+            tbDataReaded.Text = securityStatus.ToString("x2") + " " + ByteArrayToHexString(TempDataRead).Replace(" ", "")
         End If
-        AddCmdLog("ReadSingleBlock", iRet, readerStateSetting)
+        AddCmdLog("ReadSingleBlock", iRet, errorCode)
     End Sub
 
 End Class
