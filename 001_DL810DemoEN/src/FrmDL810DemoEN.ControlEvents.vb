@@ -28,59 +28,59 @@ Partial Public Class FrmDL810DemoEN
         End If
 
         If rdbScanModeWithUID.Checked Then
-            btScanParam(1) = CByte((btScanParam(1) Or &H2))
+            btScanParam(1) = btScanParam(1) Or &H2
         Else
-            btScanParam(1) = CByte((btScanParam(1) And &HFD))
+            btScanParam(1) = btScanParam(1) And &HFD
         End If
 
         If rdbScanModeIncludeSpecifyBlock.Checked Then
-            btScanParam(1) = CByte((btScanParam(1) Or &H4))
+            btScanParam(1) = btScanParam(1) Or &H4
         Else
-            btScanParam(1) = CByte((btScanParam(1) And &HFB))
+            btScanParam(1) = btScanParam(1) And &HFB
         End If
 
         If rdbScanModeWithSecWord.Checked Then
-            btScanParam(1) = CByte((btScanParam(1) Or &H8))
+            btScanParam(1) = btScanParam(1) Or &H8
         Else
-            btScanParam(1) = CByte((btScanParam(1) And &HF7))
+            btScanParam(1) = btScanParam(1) And &HF7
         End If
 
         If rdbScanModeHex.Checked Then
-            btScanParam(1) = CByte((btScanParam(1) Or &H10))
+            btScanParam(1) = btScanParam(1) Or &H10
         Else
-            btScanParam(1) = CByte((btScanParam(1) And &HEF))
+            btScanParam(1) = btScanParam(1) And &HEF
         End If
 
         If rdbScanModeSwitchRF.Checked Then
-            btScanParam(1) = CByte((btScanParam(1) Or &H20))
+            btScanParam(1) = btScanParam(1) Or &H20
         Else
-            btScanParam(1) = CByte((btScanParam(1) And &HDF))
+            btScanParam(1) = btScanParam(1) And &HDF
         End If
 
         If rdbScanModeBuzzerOn.Checked Then
-            btScanParam(1) = CByte((btScanParam(1) Or &H40))
+            btScanParam(1) = btScanParam(1) Or &H40
         Else
-            btScanParam(1) = CByte((btScanParam(1) And &HBF))
+            btScanParam(1) = btScanParam(1) And &HBF
         End If
 
         If rdbScanModeLedFlicker.Checked Then
-            btScanParam(1) = CByte((btScanParam(1) Or &H80))
+            btScanParam(1) = btScanParam(1) Or &H80
         Else
-            btScanParam(1) = CByte((btScanParam(1) And &H7F))
+            btScanParam(1) = btScanParam(1) And &H7F
         End If
 
 
-        ' Each list needs a selection. SelectedIndex is -1 otherwise, and CByte(-1) throws
-        ' OverflowException.
-        btScanParam(2) = CByte(cbbScanModeStartBlock.SelectedIndex)
-        btScanParam(3) = CByte(cbbScanModeBlockCount.SelectedIndex)
-        btScanParam(4) = CByte(cbbScanModeStartByte.SelectedIndex)
-        btScanParam(5) = CByte(cbbScanModeByteCount.SelectedIndex)
+        ' Each list needs a selection. SelectedIndex is -1 otherwise, and -1 does not fit a Byte,
+        ' which throws OverflowException.
+        btScanParam(2) = cbbScanModeStartBlock.SelectedIndex
+        btScanParam(3) = cbbScanModeBlockCount.SelectedIndex
+        btScanParam(4) = cbbScanModeStartByte.SelectedIndex
+        btScanParam(5) = cbbScanModeByteCount.SelectedIndex
 
         If ckbScanModeCoustomSpaceMark.Checked = False Then
             ' The preset mark is sent one-hot, so index 3 gives &H08. The index must stay under 8
-            ' or CByte overflows.
-            btScanParam(6) = CByte((&H1 << cbbScanModeSpaceMark.SelectedIndex))
+            ' or the Byte overflows.
+            btScanParam(6) = &H1 << cbbScanModeSpaceMark.SelectedIndex
         Else
             ' &H80 flags a custom mark, and its character goes in byte 7.
             btScanParam(6) = &H80
@@ -91,7 +91,7 @@ Partial Public Class FrmDL810DemoEN
         End If
 
         If ckbScanModeCoustomEndMark.Checked = False Then
-            btScanParam(8) = CByte((&H1 << cbbScanModeEndMark.SelectedIndex))
+            btScanParam(8) = &H1 << cbbScanModeEndMark.SelectedIndex
         Else
             ' Same layout as the space mark, with the custom end character in byte 9.
             btScanParam(8) = &H80
@@ -164,20 +164,20 @@ Partial Public Class FrmDL810DemoEN
 Handles rdbParseModeWPPM.Click, rdbParseModeDPPM.Click, rdbModulation100.Click, rdbModulation10.Click
         Dim returnValue As Integer
 
-        Dim returnMode As Byte
+        Dim parseMode As Byte
         ' Bit 0 selects DPPM and bit 7 the 100 modulation: WPPM/10 = 0, DPPM/10 = 1, WPPM/100 =
         ' &H80, DPPM/100 = &H81. If no pair matches, 0 is sent.
         If rdbParseModeDPPM.Checked = True And rdbModulation10.Checked = True Then
-            returnMode = 1
+            parseMode = 1
         ElseIf rdbParseModeDPPM.Checked = True And rdbModulation100.Checked = True Then
-            returnMode = &H81
+            parseMode = &H81
         ElseIf rdbParseModeWPPM.Checked = True And rdbModulation10.Checked = True Then
-            returnMode = 0
+            parseMode = 0
         ElseIf rdbParseModeWPPM.Checked = True And rdbModulation100.Checked = True Then
-            returnMode = &H80
+            parseMode = &H80
         End If
 
-        returnValue = StaticClassReaderA.SetParseMode(readerAddr, returnMode, portIndex)
+        returnValue = StaticClassReaderA.SetParseMode(readerAddr, parseMode, portIndex)
 
         ' After success the clicked button is disabled and its partner enabled, so the mode now in
         ' force can't be sent again. On failure nothing is toggled.
