@@ -180,7 +180,6 @@ Partial Public Class FrmDL810DemoEN
             End If
 
 
-            ' This comment was an error and is withdrawn.
             StatusBar1.Panels(1).Text = cbbAlreadyOpenedPortList.SelectedItem.ToString()
         End If
         ' The result is logged last so that it replaces the status text left by nested calls such
@@ -191,7 +190,7 @@ Partial Public Class FrmDL810DemoEN
     Private Sub GetParseMode()
         Dim result As Integer
         ' The value stays 0 if the call fails, but it is only read when result is 0.
-        Dim parseMode As Byte = &O0
+        Dim parseMode As Byte = 0
         result = StaticClassReaderA.GetParseMode(readerAddr, parseMode, portIndex)
         If (result = 0) Then
             ' Bit 0x80 picks 100% modulation instead of 10%, and bit 0x01 picks DPPM instead of
