@@ -62,7 +62,7 @@ Partial Public Class FrmDL810DemoEN
     ''' Each byte becomes two upper-case digits plus a space. For example, {&amp;H0A, &amp;HFF}
     ''' gives "0A FF ". Callers strip the spaces when they need a bare hex string.
     ''' </summary>
-    Private Function ByteArrayToHexString(ByVal data() As Byte) As [String]
+    Private Function ByteArrayToHexString(ByVal data() As Byte) As String
         Dim sb As New System.Text.StringBuilder(data.Length * 3)
         For Each b As Byte In data
             sb.Append(Convert.ToString(b, 16).PadLeft(2, "0"c).PadRight(3, " "c))
@@ -143,7 +143,7 @@ Partial Public Class FrmDL810DemoEN
         ' the 8-byte UID.
         Dim uidtmp(8) As Byte
         Dim uidStr As String = "" '用以再16进制显示UID
-        Dim Onelog As Byte = 0
+        Dim inventoryState As Byte = 0
 
         cbbUIDListforInfo.Items.Clear()
         cbbUserUidList.Items.Clear()
@@ -164,8 +164,8 @@ Partial Public Class FrmDL810DemoEN
                 Return
             End If
             tempAFI = Convert.ToByte(tbAFI.Text, 16)
-            ' Onelog is 1 only when an AFI is supplied.
-            Onelog = 1
+            ' inventoryState is 1 only when an AFI is supplied.
+            inventoryState = 1
         End If
 
         If sender Is btnUserInventoryWithAFI Then
@@ -174,10 +174,10 @@ Partial Public Class FrmDL810DemoEN
                 Return
             End If
             tempAFI = Convert.ToByte(tbUserAFI.Text, 16)
-            Onelog = 1
+            inventoryState = 1
         End If
 
-        iRet = ReaderA.StaticClassReaderA.Inventory(readerAddr, Onelog, tempAFI, uidtmp, CardNum, portIndex)
+        iRet = ReaderA.StaticClassReaderA.Inventory(readerAddr, inventoryState, tempAFI, uidtmp, CardNum, portIndex)
 
         If iRet = 0 Then
             uidStr = ByteArrayToHexString(uidtmp).Replace(" ", "")
@@ -206,11 +206,11 @@ Partial Public Class FrmDL810DemoEN
         Dim tagNum As Byte = 0
         Dim Lvi As New ListViewItem
         Dim uidstr As String = ""
-        Dim tagTypeStr As String = ""
+        Dim firmName As String = ""
         Dim uidtmp As String = ""
         Dim tempBlockSize As Byte = 0
         Dim tempBlockNum As Byte = 0
-        Dim TagTypeStr0 As String = ""
+        Dim tagTypeStr As String = ""
 
         cbbUIDListforInfo.Items.Clear()
         cbbUserUidList.Items.Clear()
@@ -300,9 +300,9 @@ Partial Public Class FrmDL810DemoEN
                         ' Offsets 14 and 16 are UID bytes 6 and 7, because the UID starts after
                         ' the 2-character leading byte. These are the same bytes GetSystemInfo
                         ' passes as tempUid(6) and tempUid(7). For an unknown code, tempBlockSize,
-                        ' tempBlockNum and TagTypeStr0 keep the previous tag's values.
-                        GetTagInfo(Convert.ToByte(DSFIDAndUIDList.Substring(18 * m + 14, 2), 16), Convert.ToByte(DSFIDAndUIDList.Substring(18 * m + 16, 2), 16), tagTypeStr, tempBlockSize, tempBlockNum, TagTypeStr0)
-                        ChangeSubItem(Lvi, 1, tagTypeStr)
+                        ' tempBlockNum and tagTypeStr keep the previous tag's values.
+                        GetTagInfo(Convert.ToByte(DSFIDAndUIDList.Substring(18 * m + 14, 2), 16), Convert.ToByte(DSFIDAndUIDList.Substring(18 * m + 16, 2), 16), firmName, tempBlockSize, tempBlockNum, tagTypeStr)
+                        ChangeSubItem(Lvi, 1, firmName)
                         uidstr = DSFIDAndUIDList.Substring(18 * m + 2, 16)
                         ChangeSubItem(Lvi, 2, uidstr)
                         uidstr = DSFIDAndUIDList.Substring(18 * m, 2)
