@@ -248,10 +248,10 @@ namespace DL810Demo
 		}
 
 		#region Private Function
-		/*Convert EEWriterVersion to ReaderType*/
-		private string GetReaderType ( byte version )
+		/*Convert the reader type code to its name*/
+		private string GetReaderType ( byte readerType )
 		{
-			switch (version)
+			switch (readerType)
 			{
 				case 0x30:
 					return "DL810_91F";
@@ -878,7 +878,7 @@ namespace DL810Demo
 			// becomes {0xE0, 0x04}.
 			byte[] buffer = new byte[s.Length / 2];
 			for (int i = 0; i < s.Length; i += 2) 
-				buffer[i / 2] = (byte)Convert.ToByte(s.Substring(i, 2), 16);
+				buffer[i / 2] = Convert.ToByte(s.Substring(i, 2), 16);
 			return buffer;
 		}
 
@@ -895,7 +895,7 @@ namespace DL810Demo
 		private void btnStayQuite_Click(object sender, System.EventArgs e)
 		{
 			int		result = 0x30;
-			byte	aflagStayQuiet = 0;
+			byte	errorCode = 0;
 			byte[]	uidBytes = new byte[8];
 
 			if (!GetCurrentUsePort ())
@@ -912,15 +912,15 @@ namespace DL810Demo
 			
 			// Stay Quiet always sends the selected UID, whatever the address mode.
 			uidBytes = HexStringToByteArray(cbUIDListforInfo.SelectedItem.ToString());
-			result = StaticClassReaderA.StayQuiet ( ref readerAddr, uidBytes, ref aflagStayQuiet, portIndex );
-			AddCmdLog (btnStayQuite.Text, result, aflagStayQuiet);
+			result = StaticClassReaderA.StayQuiet ( ref readerAddr, uidBytes, ref errorCode, portIndex );
+			AddCmdLog (btnStayQuite.Text, result, errorCode);
 		}
 
 		/*Select*/
 		private void btnSelect_Click(object sender, System.EventArgs e)
 		{
 			int		result = 0x30;
-			byte	aflagSelect = 0;
+			byte	errorCode = 0;
 			byte[]	uidBytes = new byte[8];
 
 			if (!GetCurrentUsePort ())
@@ -936,8 +936,8 @@ namespace DL810Demo
 			}
 			
 			uidBytes = HexStringToByteArray(cbUIDListforInfo.SelectedItem.ToString());
-			result = StaticClassReaderA.Select ( ref readerAddr, uidBytes, ref aflagSelect, portIndex );
-			AddCmdLog (btnSelect.Text, result, aflagSelect);
+			result = StaticClassReaderA.Select ( ref readerAddr, uidBytes, ref errorCode, portIndex );
+			AddCmdLog (btnSelect.Text, result, errorCode);
 		}
 
 		/*get State*/
@@ -1011,7 +1011,7 @@ namespace DL810Demo
 		{
 			int		result = 0x30;
 			byte	state;
-			byte	aflagReset = 0;
+			byte	errorCode = 0;
 			byte[]	uidBytes = new byte[8];
 
 			if (!GetCurrentUsePort ())
@@ -1033,8 +1033,8 @@ namespace DL810Demo
 				uidBytes = null;
 
 			state = GetState();
-			result = StaticClassReaderA.ResetToReady ( ref readerAddr, ref state, uidBytes, ref aflagReset, portIndex );
-			AddCmdLog (btnResetToReady.Text, result, aflagReset);
+			result = StaticClassReaderA.ResetToReady ( ref readerAddr, ref state, uidBytes, ref errorCode, portIndex );
+			AddCmdLog (btnResetToReady.Text, result, errorCode);
 		}
 
 		/*rbAddressMode Click*/
@@ -1123,14 +1123,14 @@ namespace DL810Demo
 			int		    result = 0x30;
 			byte		state = 0, infoFlag = 0;
 			byte[]		tagUid = new byte[8];
-			byte[]		dfsid = new byte[8];
-			byte		dfReference = 0, afReference = 0, icReference = 0;
+			byte[]		uidOut = new byte[8];
+			byte		dsfid = 0, afi = 0, icReference = 0;
 			byte[]		memorySize = new byte[2];
-			byte		cmdSet = 0;
+			byte		errorCode = 0;
 			byte		blockSize = 0, maxBlockNum = 0;
-			string		typeName = "", typeTag = "";
+			string		firmName = "", typeTag = "";
 			
-			int			blockSizeValue;
+			int			blockNumber;
 
 			tbSystemInfoData.Text = "";
 			tbSystemInfo.Text = "";
@@ -1162,24 +1162,24 @@ namespace DL810Demo
 			if (rbAddressMode.Checked)
 				tagUid = HexStringToByteArray(cbUIDListforInfo.SelectedItem.ToString());
 
-			result = StaticClassReaderA.GetSystemInformation(ref readerAddr, ref state, tagUid, ref infoFlag, dfsid, ref  dfReference, 
-				ref afReference, memorySize, ref icReference, ref cmdSet, portIndex);
+			result = StaticClassReaderA.GetSystemInformation(ref readerAddr, ref state, tagUid, ref infoFlag, uidOut, ref  dsfid, 
+				ref afi, memorySize, ref icReference, ref errorCode, portIndex);
 			if (result == 0)
 			{
-				tbSystemInfoData.Text = ByteArrayToHexString(dfsid).Replace(" ", "");
-				tbSystemInfo.Text = "UID0: " + ByteArrayToHexString(dfsid).Replace(" ", "");
+				tbSystemInfoData.Text = ByteArrayToHexString(uidOut).Replace(" ", "");
+				tbSystemInfo.Text = "UID0: " + ByteArrayToHexString(uidOut).Replace(" ", "");
 
 				// Each bit of infoFlag says whether the reader returned a field. Bit 0 is DSFID,
 				// bit 1 AFI, bit 2 memory size, and bit 3 IC reference.
 				if ( (infoFlag&0x01) == 0x01 )
 				{
-					tbSystemInfoData.Text += " " + Convert.ToString(dfReference, 16).PadLeft(2, '0').ToUpper();
-					tbSystemInfo.Text += " DSFID: " + Convert.ToString(dfReference, 16).PadLeft(2, '0').ToUpper();
+					tbSystemInfoData.Text += " " + Convert.ToString(dsfid, 16).PadLeft(2, '0').ToUpper();
+					tbSystemInfo.Text += " DSFID: " + Convert.ToString(dsfid, 16).PadLeft(2, '0').ToUpper();
 				}
 				if ( (infoFlag&0x02) == 0x02 )
 				{
-					tbSystemInfoData.Text +=  " " + Convert.ToString(afReference, 16).PadLeft(2, '0').ToUpper();
-					tbSystemInfo.Text += " AFI: " + Convert.ToString(afReference, 16).PadLeft(2, '0').ToUpper();
+					tbSystemInfoData.Text +=  " " + Convert.ToString(afi, 16).PadLeft(2, '0').ToUpper();
+					tbSystemInfo.Text += " AFI: " + Convert.ToString(afi, 16).PadLeft(2, '0').ToUpper();
 				}
 				if ( (infoFlag&0x04) == 0x04 )
 				{
@@ -1193,7 +1193,7 @@ namespace DL810Demo
 				}	
 				
 				//查询tag信息		
-				GetTagInfo (dfsid[6], dfsid[7], ref typeName, ref blockSize, ref maxBlockNum, ref typeTag);
+				GetTagInfo (uidOut[6], uidOut[7], ref firmName, ref blockSize, ref maxBlockNum, ref typeTag);
 
 				//write type
 				cbWriteType.Items.Add ("A ");
@@ -1221,9 +1221,9 @@ namespace DL810Demo
 				}
 
 				//boxMaxBlockNum
-				for (blockSizeValue = 0; blockSizeValue<256; blockSizeValue++)
+				for (blockNumber = 0; blockNumber<256; blockNumber++)
 				{
-					cbMaxBlockNum.Items.Add (blockSizeValue.ToString());
+					cbMaxBlockNum.Items.Add (blockNumber.ToString());
 				}
 				// maxBlockNum is a byte and is never assigned when GetTagInfo hits the default
 				// case. In that case it stays 0, and 0 - 1 gives SelectedIndex = -1, which clears
@@ -1232,11 +1232,10 @@ namespace DL810Demo
 				cbMaxBlockNum.SelectedIndex = maxBlockNum-1;
 
 				//status panel
-				StatusBar1.Panels[2].Text = typeName+",Type "+typeTag+","+blockSize.ToString()+"Bytes/Block,"+maxBlockNum.ToString()+"Blocks";
+				StatusBar1.Panels[2].Text = firmName+",Type "+typeTag+","+blockSize.ToString()+"Bytes/Block,"+maxBlockNum.ToString()+"Blocks";
 			}
 
-			// cmdSet is logged as the error-code byte.
-			AddCmdLog (btnGetSystemInfo.Text, result, cmdSet);
+			AddCmdLog (btnGetSystemInfo.Text, result, errorCode);
 		}
 
 		//Determine the data
