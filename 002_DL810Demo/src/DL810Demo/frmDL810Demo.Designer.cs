@@ -2589,7 +2589,7 @@ namespace DL810Demo
             // timerTestMode
             // 
             this.timerTestMode.Interval = 200;
-            this.timerTestMode.Tick += new System.EventHandler(this.timer1_Tick);
+            this.timerTestMode.Tick += new System.EventHandler(this.timerTestMode_Tick);
             // 
             // timerScanMode
             // 

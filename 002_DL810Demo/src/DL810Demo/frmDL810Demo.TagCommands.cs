@@ -14,14 +14,14 @@ namespace DL810Demo
             byte inventoryFlag = 6;
             byte AFI = 0;
             byte[] arrayUIDList = new byte[0x8fc];
-            byte totalCardNumber = 0;
+            byte cardNum = 0;
             ListViewItem item = new ListViewItem();
             string text = "";
-            string arrayString = "";
-            string str3 = "";
-            byte tagInfo1 = 0;
-            byte tagInfo2 = 0;
-            string tagInfo3 = "";
+            string firmName = "";
+            string uidListHex = "";
+            byte blockSize = 0;
+            byte blockNum = 0;
+            string tagType = "";
 
             cbUIDListforInfo.Items.Clear();
             cbUserUidList.Items.Clear();
@@ -46,14 +46,14 @@ namespace DL810Demo
             }
             else if (sender == this.btnNewInventoryScanWithAFI)
             {
-                if (this.tabControl1.SelectedIndex == 4)
+                if (this.tabControl1.SelectedTab == this.tpCoustomDataLen)
                 {
                     if (this.tbUserAFI.Text == "")
                     {
                         MessageBox.Show("Input AFI");
                         return;
                     }
-                    AFI = Convert.ToByte(this.tbUserAFI.Text, 0x10);
+                    AFI = Convert.ToByte(this.tbUserAFI.Text, 16);
                 }
                 else
                 {
@@ -62,20 +62,20 @@ namespace DL810Demo
                         MessageBox.Show("Input AFI");
                         return;
                     }
-                    AFI = Convert.ToByte(this.tbAFI.Text, 0x10);
+                    AFI = Convert.ToByte(this.tbAFI.Text, 16);
                 }
                 inventoryFlag = 7;
             }
             else if (sender == this.btnContinueInventoryScanWithAFI)
             {
-                if (this.tabControl1.SelectedIndex == 4)
+                if (this.tabControl1.SelectedTab == this.tpCoustomDataLen)
                 {
                     if (this.tbUserAFI.Text == "")
                     {
                         MessageBox.Show("Input AFI");
                         return;
                     }
-                    AFI = Convert.ToByte(this.tbUserAFI.Text, 0x10);
+                    AFI = Convert.ToByte(this.tbUserAFI.Text, 16);
                 }
                 else
                 {
@@ -84,29 +84,29 @@ namespace DL810Demo
                         MessageBox.Show("Input AFI");
                         return;
                     }
-                    AFI = Convert.ToByte(this.tbAFI.Text, 0x10);
+                    AFI = Convert.ToByte(this.tbAFI.Text, 16);
                 }
                 inventoryFlag = 3;
             }
             // Flag 6 starts a new inventory without AFI, 2 continues it, 7 starts a new one
             // filtered by AFI and 3 continues the filtered one. The handler that was clicked picks
             // the value, and the same flag and AFI go to the reader in one call.
-            result = StaticClassReaderA.Inventory(ref this.readerAddr, ref inventoryFlag, ref AFI, arrayUIDList, ref totalCardNumber, this.portIndex);
+            result = StaticClassReaderA.Inventory(ref this.readerAddr, ref inventoryFlag, ref AFI, arrayUIDList, ref cardNum, this.portIndex);
             if ((result == 0x0e) || (result == 0x0b) || (result == 0x0a))
             {
                 // Each tag takes 9 bytes in the reply: one DSFID byte followed by an 8-byte UID.
                 // The buffer is cut to the reported count so the hex string holds only real
                 // entries. For example, 3 tags give 27 bytes and 54 hex characters.
-                Array.Resize<byte>(ref arrayUIDList, totalCardNumber * 9);
+                Array.Resize<byte>(ref arrayUIDList, cardNum * 9);
                 // Spaces are removed so every tag is exactly 18 hex characters. All the Substring
                 // offsets below depend on that width.
-                str3 = ByteArrayToHexString(arrayUIDList).Replace(" ", "");
+                uidListHex = ByteArrayToHexString(arrayUIDList).Replace(" ", "");
                 if (this.fIsTestMode)
                 {
                     // In test mode, tags from this pass are merged into the list kept across
                     // passes. The list is cleared on each timer tick, so it gathers every tag
                     // found during one tick, including the continue passes.
-                    this.DeleteRepeatUID(str3, ref this.DSFIDAndUIDList);
+                    this.DeleteRepeatUID(uidListHex, ref this.DSFIDAndUIDList);
                     // Each unique entry is 18 characters, so 5 tags give 90 characters and a count
                     // of 5. The cast to byte wraps once there are more than 255 entries.
                     this.totalCardNumber = (byte)(this.DSFIDAndUIDList.Length / 18);
@@ -134,8 +134,8 @@ namespace DL810Demo
                             // In each 18-character entry, characters 14 to 17 are the last two UID
                             // bytes. GetTagInfo turns them into the tag-type text shown in column
                             // 1.
-                            this.GetTagInfo(Convert.ToByte(this.DSFIDAndUIDList.Substring(18 * I + 14, 2), 0x10), Convert.ToByte(this.DSFIDAndUIDList.Substring(18 * I + 16, 2), 0x10), ref arrayString, ref tagInfo1, ref tagInfo2, ref tagInfo3);
-                            this.ChangeSubItem(item, 1, arrayString);
+                            this.GetTagInfo(Convert.ToByte(this.DSFIDAndUIDList.Substring(18 * I + 14, 2), 16), Convert.ToByte(this.DSFIDAndUIDList.Substring(18 * I + 16, 2), 16), ref firmName, ref blockSize, ref blockNum, ref tagType);
+                            this.ChangeSubItem(item, 1, firmName);
                             // Characters 2 to 17 are the 8-byte UID, and characters 0 and 1 are
                             // the DSFID.
                             text = this.DSFIDAndUIDList.Substring(18 * I + 2, 16);
@@ -160,17 +160,17 @@ namespace DL810Demo
                     // Outside test mode, result 0x0A adds no rows but still reaches the log below.
                     if ((result == 0x0e) || (result == 0x0b))
                     {
-                        for (I = 0; I < totalCardNumber; I++)
+                        for (I = 0; I < cardNum; I++)
                         {
-                            text = str3.Substring(18 * I, 18);
+                            text = uidListHex.Substring(18 * I, 18);
                             this.cbUIDListforInfo.Items.Add(text.Substring(2, 16));
                             this.cbUserUidList.Items.Add(text.Substring(2, 16));
                             this.lbUIDList.Items.Add(text);
                             // The label is set inside the loop, so with zero tags it keeps the "0"
                             // set at the start.
-                            this.labelCardNum.Text = totalCardNumber.ToString();
+                            this.labelCardNum.Text = cardNum.ToString();
                         }
-                        if (totalCardNumber > 0)
+                        if (cardNum > 0)
                         {
                             this.cbUIDListforInfo.SelectedIndex = 0;
                             this.cbUserUidList.SelectedIndex = 0;
@@ -243,7 +243,7 @@ namespace DL810Demo
                 MessageBox.Show("Input AFI");
                 return;
             }
-            AFI = Convert.ToByte(this.tbAFI.Text, 0x10);
+            AFI = Convert.ToByte(this.tbAFI.Text, 16);
             if (this.rbAddressMode.Checked)
             {
                 // When address mode is off, the uid array stays all zeros and is sent as is.
@@ -299,7 +299,7 @@ namespace DL810Demo
                 MessageBox.Show("Input DSFID");
                 return;
             }
-            DSFID = Convert.ToByte(this.tbDSFID.Text, 0x10);
+            DSFID = Convert.ToByte(this.tbDSFID.Text, 16);
             if (this.rbAddressMode.Checked)
             {
                 uid = HexStringToByteArray(this.cbUIDListforInfo.SelectedItem.ToString());
@@ -593,7 +593,7 @@ namespace DL810Demo
             this.btnStopTestMode.Enabled = false;
         }
 
-        private void timer1_Tick(object sender, EventArgs e)
+        private void timerTestMode_Tick(object sender, EventArgs e)
         {
             // The timer is stopped while the scan runs so ticks cannot pile up or run the scan
             // twice. It is restarted only if test mode is still on and the app is not closing.
@@ -946,7 +946,7 @@ namespace DL810Demo
             int result = 0x30;
             string cmdString;
             byte errorCode = 0;
-            byte cmdLength = 0;
+            byte cmdCode = 0;
             byte responseLength = 0;
             this.tbResponeTramsparentRead.Text = "";
             if (!this.GetCurrentUsePort())
@@ -966,12 +966,12 @@ namespace DL810Demo
                 return;
             }
             cmdData = new byte[cmdString.Length / 2];
-            // The first typed byte is treated as the command length and is not sent as data. The
-            // remaining bytes become the payload, and its length is passed separately.
-            cmdLength = Convert.ToByte(cmdString.Substring(0, 2), 0x10);
+            // The first typed byte is the command code and is not sent as data. The remaining
+            // bytes become the payload, and its length is passed separately.
+            cmdCode = Convert.ToByte(cmdString.Substring(0, 2), 16);
             cmdString = cmdString.Remove(0, 2);
             cmdData = HexStringToByteArray(cmdString);
-            result = StaticClassReaderA.TransparentRead(ref this.readerAddr, cmdLength, (byte)cmdData.Length, cmdData, ref responseLength, responseData, ref errorCode, this.portIndex);
+            result = StaticClassReaderA.TransparentRead(ref this.readerAddr, cmdCode, (byte)cmdData.Length, cmdData, ref responseLength, responseData, ref errorCode, this.portIndex);
             // The response buffer is trimmed to the length the reader reported, even on failure; a
             // length of 0 gives an empty array.
             Array.Resize<byte>(ref responseData, responseLength);
