@@ -9,8 +9,8 @@ namespace DL810Demo
         #region 公共函数
         /// <summary>
         /// Sends a raw pass-through command built from the hex text box. The first 4 bytes are the
-        /// device info, the next byte is the after-timeout flag, and the rest is the command
-        /// payload. Spaces are stripped before parsing.
+        /// device info, the next byte is the command code, and the rest is the command payload.
+        /// Spaces are stripped before parsing.
         /// </summary>
         private void btnTransparentWrite_Click(object sender, EventArgs e)
         {
@@ -21,7 +21,7 @@ namespace DL810Demo
             string InputData;
             byte ErrorCode = 0;
             byte validResponeLen = 0;
-            byte AfterTimeOutFlag = 0;
+            byte cmdCode = 0;
 
             tbResponeTramsparentWrite.Text = "";
             if (GetCurrentUsePort() == false)
@@ -36,19 +36,19 @@ namespace DL810Demo
             }
 
             InputData = this.tbCmdTramsparentWrite.Text.Replace(" ", "");
-            // Ten hex characters cover the 4-byte device info plus the 1-byte flag. A 10-character
-            // input therefore sends an empty payload.
+            // Ten hex characters cover the 4-byte device info plus the 1-byte command code. A
+            // 10-character input therefore sends an empty payload.
             if (InputData.Length < 10)
             {
                 MessageBox.Show("Command Too Short");
                 return;
             }
             deviceInfo = HexStringToByteArray(InputData.Substring(0, 8));
-            AfterTimeOutFlag = Convert.ToByte(InputData.Substring(8, 2), 16);
+            cmdCode = Convert.ToByte(InputData.Substring(8, 2), 16);
             CmdData = HexStringToByteArray(InputData.Substring(10, InputData.Length - 10)); 
 
             // The payload length is cast to byte, so a payload over 255 bytes wraps its length.
-            result = StaticClassReaderA.TransparentWrite(ref readerAddr, deviceInfo, AfterTimeOutFlag, (byte)CmdData.Length, CmdData,
+            result = StaticClassReaderA.TransparentWrite(ref readerAddr, deviceInfo, cmdCode, (byte)CmdData.Length, CmdData,
                 ref validResponeLen, ResponeBuffer, ref ErrorCode, portIndex);
 
             // The 256-byte buffer is trimmed to the reported length, so only valid reply bytes are
@@ -64,19 +64,19 @@ namespace DL810Demo
         }
 
         /// <summary>
-        /// This is the customized pass-through variant. It uses a 2-byte device info prefix (4 hex
-        /// chars), then a 1-byte flag, then the payload.
+        /// This is the customized pass-through variant. It uses a 2-byte response time (4 hex
+        /// chars), then a 1-byte command code, then the payload.
         /// </summary>
         private void btnTransparentSpecifyResponeTime_Click(object sender, EventArgs e)
         {
             byte[] CmdData;
             byte[] ResponeBuffer = new byte[256];
-            byte[] deviceInfo = new byte[2];
+            byte[] responseTime = new byte[2];
             int result = 0x30;
             string InputData;
             byte ErrorCode = 0;
             byte validResponeLen = 0;
-            byte AfterTimeOutFlag = 0;
+            byte cmdCode = 0;
 
             tbResponeTransparentSpecifyResponeTime.Text = "";
             if (GetCurrentUsePort() == false)
@@ -84,24 +84,24 @@ namespace DL810Demo
                 MessageBox.Show("Open ComPort, Please");
                 return;
             }
-            if (this.btnCmdTransparentSpecifyResponeTime.Text == "")
+            if (this.tbCmdTransparentSpecifyResponeTime.Text == "")
             {
                 MessageBox.Show("Input Command Data");
                 return;
             }
             
-            InputData = this.btnCmdTransparentSpecifyResponeTime.Text.Replace(" ", "");
-            // Six hex characters cover the 2-byte prefix and the flag byte.
+            InputData = this.tbCmdTransparentSpecifyResponeTime.Text.Replace(" ", "");
+            // Six hex characters cover the 2-byte response time and the command code.
             if (InputData.Length < 6)
             {
                 MessageBox.Show("Command Too Short");
                 return;
             }
-            deviceInfo = HexStringToByteArray(InputData.Substring(0, 4));
-            AfterTimeOutFlag = Convert.ToByte(InputData.Substring(4, 2), 16);
+            responseTime = HexStringToByteArray(InputData.Substring(0, 4));
+            cmdCode = Convert.ToByte(InputData.Substring(4, 2), 16);
             CmdData = HexStringToByteArray(InputData.Substring(6, InputData.Length - 6)); 
 
-            result = StaticClassReaderA.TransparentCustomizedCmd(ref readerAddr, deviceInfo, AfterTimeOutFlag, (byte)CmdData.Length, CmdData,
+            result = StaticClassReaderA.TransparentCustomizedCmd(ref readerAddr, responseTime, cmdCode, (byte)CmdData.Length, CmdData,
                                             ref validResponeLen, ResponeBuffer, ref ErrorCode, portIndex);
             Array.Resize(ref ResponeBuffer, validResponeLen);
             if (result == 0)
@@ -175,7 +175,7 @@ namespace DL810Demo
 
         private void btnUserReadSingleBlock_Click(object sender, EventArgs e)
         {
-            byte InventoryAFI = 0x00;
+            byte state = 0x00;
             byte ErrorCode = 0x00;
             int result = 0x30;
             byte StartBlockNum = 0x00;
@@ -193,10 +193,10 @@ namespace DL810Demo
             StartBlockNum = (byte)cbUserBlockNumber.SelectedIndex;
             // 0xA0 is used in address mode, when a UID is selected. 0xA1 is used otherwise, and an
             // all-zero 8-byte UID is passed.
-            InventoryAFI = 0xA0;
+            state = 0xA0;
             if (rbtnUserAddressMode.Checked == false)
             {
-                InventoryAFI = 0xA1;
+                state = 0xA1;
             }
 
             if(rbtnUserAddressMode.Checked == true&&(cbUserUidList.Items.Count == 0 || cbUserUidList.SelectedItem == null))
@@ -207,7 +207,7 @@ namespace DL810Demo
 
             if (rbtnUserAddressMode.Checked == true) useAddr = HexStringToByteArray(cbUserUidList.SelectedItem.ToString());
             else useAddr = uid;
-            result = StaticClassReaderA.CustomizedReadSingleBlock(ref readerAddr, ref InventoryAFI,
+            result = StaticClassReaderA.CustomizedReadSingleBlock(ref readerAddr, ref state,
                                               useAddr, StartBlockNum, blockData, ref ErrorCode, portIndex);
             if (result == 0)
             {
@@ -223,7 +223,7 @@ namespace DL810Demo
 
         private void btnUserReadMultiBlock_Click(object sender, EventArgs e)
         {
-            byte InventoryAFI = 0x00;
+            byte state = 0x00;
             byte ErrorCode = 0x00;
             int result = 0x30;
             byte StartBlockNum = 0x00;
@@ -234,7 +234,7 @@ namespace DL810Demo
             byte BlockNumToOperation = 0x00;
             byte blockSize = 0x00;
             byte[] DataBuffer;
-            frmMultipleBlockDataList frmMultipleBlockDataList;
+            frmMultipleBlockDataList dataList;
             string DataBufferValid;
             string Data;
 
@@ -265,18 +265,18 @@ namespace DL810Demo
             // bytes.
             DataBuffer = new byte[(blockSize + 1) * BlockNumToOperation];
 
-            InventoryAFI = 0xA0;
+            state = 0xA0;
             if (rbtnUserAddressMode.Checked == false)
-                InventoryAFI = 0xA1;
+                state = 0xA1;
             if (rbtnUserAddressMode.Checked == true) useAddr = HexStringToByteArray(cbUserUidList.SelectedItem.ToString());
             else useAddr = uid;
             result = StaticClassReaderA.CustomizedReadMultipleBlock(ref readerAddr,
-                                              ref InventoryAFI, useAddr, StartBlockNum, BlockNumToOperation,
+                                              ref state, useAddr, StartBlockNum, BlockNumToOperation,
                                               DataBuffer, ref ErrorCode, portIndex);
 
             if (result == 0)
             {
-                frmMultipleBlockDataList = new frmMultipleBlockDataList();
+                dataList = new frmMultipleBlockDataList();
 
                 DataBufferValid = ByteArrayToHexString(DataBuffer).Replace(" ", ""); ;
 
@@ -287,11 +287,11 @@ namespace DL810Demo
                     // Rows are indexed from zero relative to the start block.
                     Data = DataBufferValid.Substring((Index - StartBlockNum) * (blockSize + 1) * 2, (blockSize + 1) * 2);
 
-                    frmMultipleBlockDataList.ListView1.Items.Add(Index.ToString());
-                    frmMultipleBlockDataList.ListView1.Items[Index - StartBlockNum].SubItems.Add(Data.Insert(2, " "));
+                    dataList.ListView1.Items.Add(Index.ToString());
+                    dataList.ListView1.Items[Index - StartBlockNum].SubItems.Add(Data.Insert(2, " "));
                 }
 
-                frmMultipleBlockDataList.Show();
+                dataList.Show();
             }
             AddCmdLog(btnReadMultiBlock.Text, result, ErrorCode);
 
@@ -300,7 +300,7 @@ namespace DL810Demo
 
         private void btnUserWriteSingleBlock_Click(object sender, EventArgs e)
         {
-            byte InventoryAFI = 0x00;
+            byte state = 0x00;
             byte ErrorCode = 0x00;
             int result = 0x30;
             byte StartBlockNum = 0x00;
@@ -338,21 +338,21 @@ namespace DL810Demo
             // address mode.
             if (cbUserWriteType.SelectedIndex == 0)
             {
-                InventoryAFI = 0xA0;
+                state = 0xA0;
                 if (rbtnUserAddressMode.Checked == false)
                 {
-                    InventoryAFI = 0xA1;
+                    state = 0xA1;
                 }
             }
             else
             {
-                InventoryAFI = 0xA8;
+                state = 0xA8;
                 if (rbtnUserAddressMode.Checked == false)
                 {
-                    InventoryAFI = 0xA9;
+                    state = 0xA9;
                 }
             }
-            result = StaticClassReaderA.CustomizedWriteSingleBlock(ref readerAddr, ref InventoryAFI,
+            result = StaticClassReaderA.CustomizedWriteSingleBlock(ref readerAddr, ref state,
                                               useAddr, StartBlockNum, blockData, UserDefineBlockSize,
                                                ref ErrorCode, portIndex);
 

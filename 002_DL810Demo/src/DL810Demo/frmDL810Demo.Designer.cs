@@ -242,7 +242,7 @@ namespace DL810Demo
             this.Label50 = new System.Windows.Forms.Label();
             this.gbpSpecifyRsptimeTransparentCmd = new System.Windows.Forms.GroupBox();
             this.Label10 = new System.Windows.Forms.Label();
-            this.btnCmdTransparentSpecifyResponeTime = new System.Windows.Forms.TextBox();
+            this.tbCmdTransparentSpecifyResponeTime = new System.Windows.Forms.TextBox();
             this.btnTransparentSpecifyResponeTime = new System.Windows.Forms.Button();
             this.Label11 = new System.Windows.Forms.Label();
             this.tbResponeTransparentSpecifyResponeTime = new System.Windows.Forms.TextBox();
@@ -2134,7 +2134,7 @@ namespace DL810Demo
             // gbpSpecifyRsptimeTransparentCmd
             // 
             this.gbpSpecifyRsptimeTransparentCmd.Controls.Add(this.Label10);
-            this.gbpSpecifyRsptimeTransparentCmd.Controls.Add(this.btnCmdTransparentSpecifyResponeTime);
+            this.gbpSpecifyRsptimeTransparentCmd.Controls.Add(this.tbCmdTransparentSpecifyResponeTime);
             this.gbpSpecifyRsptimeTransparentCmd.Controls.Add(this.btnTransparentSpecifyResponeTime);
             this.gbpSpecifyRsptimeTransparentCmd.Controls.Add(this.Label11);
             this.gbpSpecifyRsptimeTransparentCmd.Controls.Add(this.tbResponeTransparentSpecifyResponeTime);
@@ -2151,12 +2151,12 @@ namespace DL810Demo
             this.Label10.Size = new System.Drawing.Size(70, 15);
             this.Label10.Text = "Command:";
             // 
-            // btnCmdTransparentSpecifyResponeTime
+            // tbCmdTransparentSpecifyResponeTime
             // 
-            this.btnCmdTransparentSpecifyResponeTime.Location = new System.Drawing.Point(80, 20);
-            this.btnCmdTransparentSpecifyResponeTime.Name = "btnCmdTransparentSpecifyResponeTime";
-            this.btnCmdTransparentSpecifyResponeTime.Size = new System.Drawing.Size(760, 21);
-            this.btnCmdTransparentSpecifyResponeTime.KeyPress += new System.Windows.Forms.KeyPressEventHandler(this.tbCmdTramsparentRead_KeyPress);
+            this.tbCmdTransparentSpecifyResponeTime.Location = new System.Drawing.Point(80, 20);
+            this.tbCmdTransparentSpecifyResponeTime.Name = "tbCmdTransparentSpecifyResponeTime";
+            this.tbCmdTransparentSpecifyResponeTime.Size = new System.Drawing.Size(760, 21);
+            this.tbCmdTransparentSpecifyResponeTime.KeyPress += new System.Windows.Forms.KeyPressEventHandler(this.tbCmdTramsparentRead_KeyPress);
             // 
             // btnTransparentSpecifyResponeTime
             // 
@@ -2906,7 +2906,7 @@ namespace DL810Demo
         private System.Windows.Forms.Label Label50;
         private System.Windows.Forms.GroupBox gbpSpecifyRsptimeTransparentCmd;
         private System.Windows.Forms.Label Label10;
-        private System.Windows.Forms.TextBox btnCmdTransparentSpecifyResponeTime;
+        private System.Windows.Forms.TextBox tbCmdTransparentSpecifyResponeTime;
         private System.Windows.Forms.Button btnTransparentSpecifyResponeTime;
         private System.Windows.Forms.Label Label11;
         private System.Windows.Forms.TextBox tbResponeTransparentSpecifyResponeTime;

@@ -169,7 +169,7 @@ namespace DL810Demo.Tests
                 d.SetText("tbCmdTramsparentWrite", "00000000 21 06 11223344");
                 d.Click("btnTransparentWrite");
                 Assert.Equal("00 ", d.Text("tbResponeTramsparentWrite"));
-                d.SetText("btnCmdTransparentSpecifyResponeTime", "0010 20 06");
+                d.SetText("tbCmdTransparentSpecifyResponeTime", "0010 20 06");
                 d.Click("btnTransparentSpecifyResponeTime");
                 Assert.Equal("00 11 22 33 44 ", d.Text("tbResponeTransparentSpecifyResponeTime"));
                 d.SetText("tbCmdTramsparentRead", "2");

@@ -219,7 +219,7 @@ namespace DL810Demo.Tests
                 Assert.False(Typed(d, "tbDataToWrite", 'f'));
                 Assert.True(Typed(d, "tbDataToWrite", 'z'));
                 Assert.True(Typed(d, "tbAFI", ' '));
-                Assert.False(Typed(d, "btnCmdTransparentSpecifyResponeTime", ' '));
+                Assert.False(Typed(d, "tbCmdTransparentSpecifyResponeTime", ' '));
                 Assert.True(Typed(d, "tbCmdTramsparentWrite", 'q'));
             }
         }
