@@ -116,8 +116,8 @@ Partial Public Class FrmDL810DemoEN
         Dim byteTotalPerBlockLength As Byte = 0     'BlockLen
 
         Dim uidlng() As Byte = {0, 0, 0, 0, 0, 0, 0, 0}
-        Dim secByte() As Byte
-        Dim byteGettedBlockNum() As Byte
+        Dim blockData() As Byte
+        Dim securityStatus() As Byte
 
         '{$ Check Address Mode
         If rdbAddressMode.Checked = True And (cbbUIDListforInfo.Items.Count = 0 Or cbbUIDListforInfo.SelectedItem Is Nothing) Then
@@ -153,10 +153,10 @@ Partial Public Class FrmDL810DemoEN
         byteTotalPerBlockLength = cbbBlockSize.SelectedIndex * 4 + 4
 
         '{$ Initial Output Parameter
-        ReDim secByte((byteTotalPerBlockLength * byteActualBlockNum) - 1)
-        ' Output buffers are sized before the call. secByte holds exactly blockLen * count bytes
-        ' (e.g. 8 * 4 = 32), and byteGettedBlockNum holds one entry per block.
-        ReDim byteGettedBlockNum(byteActualBlockNum - 1)
+        ReDim blockData((byteTotalPerBlockLength * byteActualBlockNum) - 1)
+        ' Output buffers are sized before the call. blockData holds exactly blockLen * count bytes
+        ' (e.g. 8 * 4 = 32), and securityStatus holds one entry per block.
+        ReDim securityStatus(byteActualBlockNum - 1)
 
         '{$ Parameters for Read Parameter
         uidpara = GetState(byteTotalPerBlockLength, "", False)
@@ -165,7 +165,7 @@ Partial Public Class FrmDL810DemoEN
         End If
 
         '{$ Communication with Reader
-        ret = StaticClassReaderA.ReadMultipleBlock(readerAddr, uidpara, uidlng, byBlockNo, byteActualBlockNum, byteGettedBlockNum, secByte, errorCode, portIndex)
+        ret = StaticClassReaderA.ReadMultipleBlock(readerAddr, uidpara, uidlng, byBlockNo, byteActualBlockNum, securityStatus, blockData, errorCode, portIndex)
 
         Dim tmpData As String
         ' Results are shown only when ret is 0; the log records every outcome.
@@ -174,13 +174,13 @@ Partial Public Class FrmDL810DemoEN
             If cbbUIDListforInfo.SelectedItem IsNot Nothing Then
                 frmMultiBlock.Text = cbbUIDListforInfo.SelectedItem.ToString
             End If
-            tmpData = ByteArrayToHexString(secByte).Replace(" ", "")
+            tmpData = ByteArrayToHexString(blockData).Replace(" ", "")
             For i As Integer = byBlockNo To cbbEndBlockNum.SelectedIndex + 1 - 1 'zero based
                 frmMultiBlock.ListView1.Items.Add(i.ToString)
-                ' Each row shows the matching byteGettedBlockNum entry as two hex digits, then
+                ' Each row shows the matching securityStatus entry as two hex digits, then
                 ' that block's slice of tmpData. The slice is blockLen * 2 characters at offset
                 ' row * blockLen * 2, e.g. with 8-byte blocks row 1 covers characters 16 to 31.
-                frmMultiBlock.ListView1.Items(i - byBlockNo).SubItems.Add(Convert.ToString(byteGettedBlockNum(i - byBlockNo), 16).PadLeft(2, "0"c) & " " & tmpData.Substring((i - byBlockNo) * (byteTotalPerBlockLength) * 2, (byteTotalPerBlockLength) * 2))
+                frmMultiBlock.ListView1.Items(i - byBlockNo).SubItems.Add(Convert.ToString(securityStatus(i - byBlockNo), 16).PadLeft(2, "0"c) & " " & tmpData.Substring((i - byBlockNo) * (byteTotalPerBlockLength) * 2, (byteTotalPerBlockLength) * 2))
             Next
             frmMultiBlock.Show()
         End If
@@ -266,7 +266,7 @@ Partial Public Class FrmDL810DemoEN
         '{$ initial variable
         Dim blknum As Byte = 0
         Dim uid() As Byte = {0, 0, 0, 0, 0, 0, 0, 0}
-        Dim secByte(8) As Byte
+        Dim blockData(8) As Byte
 
         '{$ Check and set output display
         Try
@@ -291,14 +291,14 @@ Partial Public Class FrmDL810DemoEN
             End If
 
             '{$ Communication with Reader
-            ret = StaticClassReaderA.CustomizedReadSingleBlock(readerAddr, uidparam, uid, blknum, secByte, errorCode, portIndex)
+            ret = StaticClassReaderA.CustomizedReadSingleBlock(readerAddr, uidparam, uid, blknum, blockData, errorCode, portIndex)
 
             If ret = 0 Then
                 ' The result keeps one byte more than the block size. The display then puts a
                 ' space after the first byte so it stands apart from the block data, e.g. size 4
                 ' gives 5 bytes shown as "XX XXXXXXXX".
-                System.Array.Resize(secByte, UserDefineBlockSize + 1)
-                tbUserDataGetted.Text = ByteArrayToHexString(secByte).Replace(" ", "").Insert(2, " ")
+                System.Array.Resize(blockData, UserDefineBlockSize + 1)
+                tbUserDataGetted.Text = ByteArrayToHexString(blockData).Replace(" ", "").Insert(2, " ")
             End If
 
         Catch
@@ -318,7 +318,7 @@ Partial Public Class FrmDL810DemoEN
         '{$ initial variable
         Dim blknum As Byte = 0
         Dim uid() As Byte = {0, 0, 0, 0, 0, 0, 0, 0}
-        Dim secByte() As Byte
+        Dim blockData() As Byte
 
         '{$Check Data Length
         Try
@@ -334,8 +334,8 @@ Partial Public Class FrmDL810DemoEN
                 Exit Sub
             End If
 
-            ReDim secByte(UserDefineBlockSize)
-            secByte = HexStringToByteArray(tbUserDataToWrite.Text)
+            ReDim blockData(UserDefineBlockSize)
+            blockData = HexStringToByteArray(tbUserDataToWrite.Text)
             If rdbUserAddressMode.Checked = True Then
                 uid = HexStringToByteArray(cbbUserUidList.SelectedItem.ToString)
             End If
@@ -355,7 +355,7 @@ Partial Public Class FrmDL810DemoEN
             End If
 
             '{$ Communication with Reader
-            ret = StaticClassReaderA.CustomizedWriteSingleBlock(readerAddr, uidparam, uid, blknum, secByte, UserDefineBlockSize, errorCode, portIndex)
+            ret = StaticClassReaderA.CustomizedWriteSingleBlock(readerAddr, uidparam, uid, blknum, blockData, UserDefineBlockSize, errorCode, portIndex)
 
         Catch
         End Try
@@ -377,8 +377,8 @@ Partial Public Class FrmDL810DemoEN
         Dim byteTotalPerBlockLength As Byte = 0     'BlockLen
 
         Dim uid() As Byte = {0, 0, 0, 0, 0, 0, 0, 0}
-        Dim secByte() As Byte
-        Dim byteGettedBlockNum() As Byte
+        Dim blockData() As Byte
+        Dim securityStatus() As Byte
 
         '{$ Check Address Mode
         If rdbUserAddressMode.Checked = True And (cbbUserUidList.Items.Count = 0 Or cbbUserUidList.SelectedItem Is Nothing) Then
@@ -398,8 +398,8 @@ Partial Public Class FrmDL810DemoEN
         byteTotalPerBlockLength = UserDefineBlockSize
 
         '{$ Initial Output Parameter
-        ReDim secByte((byteTotalPerBlockLength + 1) * byteActualBlockNum)
-        ReDim byteGettedBlockNum(byteActualBlockNum)
+        ReDim blockData((byteTotalPerBlockLength + 1) * byteActualBlockNum)
+        ReDim securityStatus(byteActualBlockNum)
 
         '{$ Parameters for Read Parameter
         uidparam = &HA0
@@ -412,13 +412,13 @@ Partial Public Class FrmDL810DemoEN
         End If
 
         '{$ Communication with Reader
-        ret = StaticClassReaderA.CustomizedReadMultipleBlock(readerAddr, uidparam, uid, byBlockNo, byteActualBlockNum, secByte, errorCode, portIndex)
+        ret = StaticClassReaderA.CustomizedReadMultipleBlock(readerAddr, uidparam, uid, byBlockNo, byteActualBlockNum, blockData, errorCode, portIndex)
 
         Dim tmpData As String
         Dim tmpstr As String
         If ret = 0 Then
             Dim frmMultiBlock As New frmMultipleBlockDataList
-            tmpData = ByteArrayToHexString(secByte).Replace(" ", "")
+            tmpData = ByteArrayToHexString(blockData).Replace(" ", "")
             For i As Integer = byBlockNo To cbbUserEndBlockNumber.SelectedIndex + 1 - 1 'zero based
                 ' Each row is blockLen + 1 bytes, so (blockLen + 1) * 2 hex characters. For
                 ' example, with blockLen 4 the third row starts at character 20 and is 10 long.
