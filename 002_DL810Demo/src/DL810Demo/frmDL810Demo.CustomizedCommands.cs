@@ -231,7 +231,7 @@ namespace DL810Demo
             byte[] uid = new byte[8];
             int Index;
 
-            byte BlockNumToOperation = 0x00;
+            byte BlockCount = 0x00;
             byte blockSize = 0x00;
             byte[] DataBuffer;
             frmMultipleBlockDataList dataList;
@@ -258,12 +258,12 @@ namespace DL810Demo
                 return;
             }
             // Example: start 2, end 5 gives 4 blocks.
-            BlockNumToOperation = (byte)((cbUserEndBlockNumber.SelectedIndex - StartBlockNum + 1));
+            BlockCount = (byte)((cbUserEndBlockNumber.SelectedIndex - StartBlockNum + 1));
             blockSize = UserDefineBlockSize;
 
             // Each block takes blockSize + 1 bytes. For example, size 4 and 3 blocks need 15
             // bytes.
-            DataBuffer = new byte[(blockSize + 1) * BlockNumToOperation];
+            DataBuffer = new byte[(blockSize + 1) * BlockCount];
 
             state = 0xA0;
             if (rbtnUserAddressMode.Checked == false)
@@ -271,7 +271,7 @@ namespace DL810Demo
             if (rbtnUserAddressMode.Checked == true) useAddr = HexStringToByteArray(cbUserUidList.SelectedItem.ToString());
             else useAddr = uid;
             result = StaticClassReaderA.CustomizedReadMultipleBlock(ref readerAddr,
-                                              ref state, useAddr, StartBlockNum, BlockNumToOperation,
+                                              ref state, useAddr, StartBlockNum, BlockCount,
                                               DataBuffer, ref ErrorCode, portIndex);
 
             if (result == 0)
